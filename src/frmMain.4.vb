@@ -1,0 +1,314 @@
+Option Strict Off
+Option Explicit On
+
+Imports SpeechLib
+Imports Microsoft.VisualBasic
+Imports Microsoft.VisualBasic.Compatibility.VB6
+
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Public Sub CheckSpelling()
+        On Error Resume Next
+        Cursor.Current = Cursors.WaitCursor
+        Dim Array_Str As String
+        Dim doc As Object
+        Dim App As Object
+
+        App = CreateObject("Word.Application")
+        App.Visible = False
+
+        Select Case App.Version
+
+
+            Case "9.0"
+                doc = App.Documents.Add(, , 1, True)
+            ' Versions 9.0 through 11.0 get explicit Add arguments. Any other version uses the
+            ' plain Add.
+            Case "10.0", "11.0"
+                doc = App.Documents.Add(, , 1, True)
+            Case Else
+                doc = App.Documents.Add
+
+        End Select
+
+        Array_Str = txtEditwindow.Text
+        ' Writing Selection.Text puts the editor text into the new document so that CheckGrammar
+        ' works on it.
+        App.Selection.Text = (txtEditwindow.Text)
+        doc.CheckGrammar()
+
+        ' If Word hands back a blank selection, the copy kept in Array_Str is restored so the
+        ' editor is not emptied.
+        If Trim(App.Selection.Text) = "" Then
+            txtEditwindow.Text = Array_Str
+        Else
+            txtEditwindow.Text = App.Selection.Text
+        End If
+
+        txtEditwindow.Text() = txtEditwindow.Text = (doc.Content)
+        ' Close(False) discards the scratch document without a save prompt. Quit ends the hidden
+        ' Word instance.
+        doc.Close(False)
+        doc = Nothing
+        App.Quit()
+        App = Nothing
+        Cursor.Current = Cursors.AppStarting
+
+    End Sub
+
+    Public Sub SaveToWave()
+        On Error GoTo Err_Handler
+        Dim Str As New SpFileStream
+
+        'Set the file format
+        Str.Format.Type = SpeechLib.SpeechAudioFormatType.SAFT22kHz16BitMono
+        On Error GoTo Err_Handler
+        ComDlgSave.OverwritePrompt = True
+        ComDlgSave.CheckPathExists = True
+        ComDlgSave.Title = "Save to a Wave File"
+        ComDlgSave.Filter = "Wave Files (*.wav)|*.wav"
+        ComDlgSave.FilterIndex = 2
+        ComDlgSave.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Tech Speech\Wave Files"
+        ComDlgSave.FileName = ""
+
+        'Show the dialog box
+        ComDlgSave.ShowDialog()
+        ' FileName was cleared before the dialog opened, so an empty name here means no file was
+        ' chosen.
+        If ComDlgSave.FileName = "" Then Exit Sub ' Canceled by user.
+
+        Str.Open(ComDlgSave.FileName, SpeechStreamFileMode.SSFMCreateForWrite)
+
+        ' set the stream to receive speech values
+        Voice.AudioOutputStream = Str
+        Voice.Speak(txtEditwindow.Text)
+        ' Speak with default flags returns only after speaking finishes, so the stream holds all
+        ' of the audio before it is closed.
+        Str.Close()
+        Str = Nothing
+        ' make sure each time you're outputting speech values to the stream to do this
+        Voice.AudioOutputStream = Nothing
+        LoadWaveFiles()
+
+' Execution also falls into this label after a successful save. Err.Number is then 0, so
+' SetSpeakingState(False, ...) runs on both success and failure.
+Err_Handler:
+        If Err.Number <> 32755 Then     'CHECK IF CANCEL WAS SELECTED
+            SetSpeakingState(False, m_bPaused)
+        Else
+            'User selected Cancel
+            If Err.Number = 432 Then
+                MsgBox(prompt:="File is in use. Please close the program currently using file.", buttons:=vbCritical, title:="File in use.")
+            Else
+            End If
+        End If
+    End Sub
+
+    Public Sub LoadChar()
+        On Error Resume Next
+        Dim default_Renamed, n2, FileName, x
+
+        n2 = 0
+        default_Renamed = GetSetting(My.Application.Info.ProductName, "Character", "Name", My.Application.Info.DirectoryPath & "\Characters\Robby the Robot\Robby.acs")
+        ' When the stored setting still equals the default full path, that .acs file is loaded
+        ' directly. Any other value is treated as a character name to look up in dirpaths.txt.
+        If default_Renamed = (My.Application.Info.DirectoryPath & "\Characters\Robby the Robot\Robby.acs") Then
+            Agent1.Characters.Load("Check", default_Renamed)
+            Check = Agent1.Characters.Item("Check")
+            Check.Hide()
+        Else
+            FileName = My.Application.Info.DirectoryPath & "\dirpaths.txt"
+            x = Dir(FileName)
+            If Len(x) > 0 Then
+            Else
+                MsgBox(FileName & "Was not found you need this file to change Characters.", vbCritical, title:="File Not Found")
+                Exit Sub
+            End If
+            FileOpen(1, FileName, OpenMode.Input)
+            While Not EOF(1) ' Begin loading the text file.
+                Dim n1
+                n1 = LineInput(1)    ' Read data into a variable
+                If n1 = "" Then
+                ElseIf n2 = 1 Then
+                    n1 = Replace(n1, "FileName:", "")
+                    ' dirpaths.txt lists each character under a line holding its name. The first
+                    ' non-empty line after that name line is taken as the "FileName:" entry, and
+                    ' its path is relative to Characters\<name>\.
+                    Agent1.Characters.Load("Check", My.Application.Info.DirectoryPath & "\Characters\" & default_Renamed & "\" & n1)
+                    Check = Agent1.Characters.Item("Check")
+                    If frmOptions.CheckBox1.Checked = True Then
+                        Check.SoundEffectsOn = True
+                    Else
+                        Check.SoundEffectsOn = False
+                    End If
+                    Check.Hide()
+                    Exit While
+                Else
+                    x = InStr(1, n1, default_Renamed)
+
+                    If x > 0 Then
+                        n2 = n2 + 1
+                    End If
+                End If
+            End While
+            ' close file after loading all the items
+            FileClose(1)
+
+        End If
+
+    End Sub
+
+    Public Sub LoadOptions()
+        On Error Resume Next
+
+        Voice = New SpVoice
+
+        Dim default_Renamed As String
+        Dim UseSAPISettings As Boolean, x As Object, x2 As Object, opt As SpeechLib.ISpeechObjectToken
+        Dim j
+        Dim FM As String
+        ' Items are appended without clearing, so each call adds the voices again.
+        For Each opt In Voice.GetVoices
+            frmOptions.VoiceCB.Items.Add(opt.GetDescription())
+        Next
+
+        frmOptions.VoiceCB.SelectedIndex = 0
+
+        ' Set up the combo boxes
+        ' Audio formats
+        AddItemToFmtCB()
+
+        ' To match the initial speed and volume to
+        ' the initial values inside the VOICE object.
+        frmOptions.RateSldr.Value = Voice.Rate
+        frmOptions.VolumeSldr.Value = Voice.Volume
+
+        ' Default to something, since other formats
+        ' can produce error messages in the ouput
+        frmOptions.FormatCB.Text = DefaultFmt
+
+        ' AudioOutput objects
+        If Voice.GetAudioOutputs.Count > 0 Then
+            For Each opt In Voice.GetAudioOutputs
+                frmOptions.AudioOutputCB.Items.Add(opt.GetDescription())
+            Next
+        Else
+            ' The placeholder guarantees the list has an item, so SelectedIndex = 0 below is
+            ' valid.
+            frmOptions.AudioOutputCB.Items.Add(NoAudioOutput)
+            frmOptions.AudioOutputCB.Enabled = False
+        End If
+
+        frmOptions.AudioOutputCB.SelectedIndex = 0
+
+        ' A missing setting defaults to True, which selects Option1. The two options are always
+        ' set as opposites.
+        UseSAPISettings = GetSetting(My.Application.Info.ProductName, "Engain", "Type", True)
+        If UseSAPISettings = False Then
+            frmOptions.Option1.Checked = False
+            frmOptions.Option2.Checked = True
+        Else
+            frmOptions.Option1.Checked = True
+            frmOptions.Option2.Checked = False
+        End If
+        frmOptions.Check1.Checked = GetSetting(My.Application.Info.ProductName, "StartUp", "LCharacter", False)
+        frmOptions.Check2.Checked = GetSetting(My.Application.Info.ProductName, "StartUp", "HCharacter", False)
+        frmOptions.VoiceCB.Text = GetSetting(My.Application.Info.ProductName, "StartUp", "TTOption", "Microsoft Mary")
+        frmOptions.CheckBox2.Checked = GetSetting(My.Application.Info.ProductName, "StartUp", "Reminder", False)
+        frmOptions.CheckBox3.Checked = GetSetting(My.Application.Info.ProductName, "StartUp", "Hide", False)
+        frmOptions.CheckBox1.Checked = GetSetting(My.Application.Info.ProductName, "StartUp", "ACharacter", False)
+        frmOptions.CheckBox6.Checked = GetSetting(My.Application.Info.ProductName, "StartUp", "HCharacter", False)
+        If frmOptions.CheckBox3.Checked = True Then
+            Me.Hide()
+        End If
+        frmOptions.NumericUpDown1.Value = GetSetting(My.Application.Info.ProductName, "StartUp", "RT", 0)
+        frmOptions.NumericUpDown2.Value = GetSetting(My.Application.Info.ProductName, "StartUp", "RL", 0)
+        frmOptions.NumericUpDown3.Value = GetSetting(My.Application.Info.ProductName, "StartUp", "RH", 0)
+        frmOptions.NumericUpDown4.Value = GetSetting(My.Application.Info.ProductName, "StartUp", "RW", 0)
+        frmOptions.NumericUpDown4.Value = GetSetting(My.Application.Info.ProductName, "StartUp", "Delay", 500)
+        frmOptions.CheckBox4.Checked = GetSetting(My.Application.Info.ProductName, "StartUp", "DelayOption", False)
+        frmOptions.CheckBox5.Checked = GetSetting(My.Application.Info.ProductName, "StartUp", "UseSpeech", True)
+
+        ' Check1 is only usable with Option1 selected. Otherwise it is disabled and cleared.
+        If frmOptions.Option1.Checked = True Then
+        Else
+            frmOptions.Check1.Enabled = False
+            frmOptions.Check1.Checked = False
+        End If
+
+        FM = My.Application.Info.DirectoryPath & "\dirpaths.txt"
+        x = Dir(FM)
+        If Len(x) > 0 Then
+        Else
+            x2 = MsgBox(FM & "Was not found you need this file to change Characters.", vbCritical, title:="File Not Found")
+            Exit Sub
+        End If
+        FileOpen(1, FM, OpenMode.Input)
+        While Not EOF(1) ' Begin loading the text file.
+            Dim b
+            b = LineInput(1)    ' Read data into a variable
+            If b = "" Then
+            Else
+                ' Only lines containing "]" are treated as section headers. The brackets are
+                ' stripped to give the character names listed in Combo1.
+                x = InStr(1, b, "]")
+                If x > 0 Then
+                    b = Replace(b, "[", "")
+                    b = Replace(b, "]", "")
+                    frmOptions.Combo1.Items.Add(b)
+                End If
+            End If
+        End While
+        ' close file after loading all the items
+        FileClose(1)
+        j = 0
+        FM = My.Application.Info.DirectoryPath & "\dirpaths.txt"
+        x = Dir(FM)
+        If Len(x) > 0 Then
+        Else
+            x2 = MsgBox(FM & "Was not found you need this file to change Characters.", vbCritical, title:="File Not Found")
+            Exit Sub
+        End If
+        default_Renamed = GetSetting(My.Application.Info.ProductName, "Character", "Name", My.Application.Info.DirectoryPath & "\Characters\Robby the Robot\Robby.acs")
+        frmOptions.Combo1.Text = default_Renamed
+        ' File number 1 is reused here, so the FileClose before this reopen is required.
+        FileOpen(1, FM, OpenMode.Input)
+        While Not EOF(1) ' Begin loading the text file.
+            Dim v
+            v = LineInput(1)    ' Read data into a variable
+            If v = "" Then
+            ElseIf j = 2 Then
+                v = Replace(v, "Picture:", "")
+                frmOptions.PictureBox1.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Characters\" & default_Renamed & "\" & v)
+                ' This early exit skips the FileClose at the end, so file number 1 must be closed
+                ' here. Otherwise it stays open and the next FileOpen(1, ...) fails.
+                FileClose(1)
+                Exit Sub
+            ElseIf j = 1 Then
+                j = j + 1
+            Else
+                x = InStr(1, v, default_Renamed)
+                If x > 0 Then
+                    j = j + 1
+                End If
+            End If
+        End While
+        ' close file after loading all the items
+        FileClose(1)
+    End Sub
+
+
+    Private Sub AddFmts(ByRef name_Renamed As String, ByVal fmt As SpeechLib.SpeechAudioFormatType)
+        On Error Resume Next
+        Dim x As String
+        ' Count is the next free index, so the name is appended at the end and its format value is
+        ' stored as item data at that same index. For example, with 3 items the name goes to index
+        ' 3.
+        x = frmOptions.FormatCB.Items.Count
+        frmOptions.FormatCB.Items.Insert(x, name_Renamed)
+        SetItemData(frmOptions.FormatCB, x, fmt)
+    End Sub
+
+
+End Class
