@@ -96,16 +96,16 @@ Partial Public Class frmMain
         files = My.Computer.FileSystem.GetFiles(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Tech Speech\Wave Files\", FileIO.SearchOption.SearchTopLevelOnly, "*.wav")
 
 
-        ' With no files, whatever the list already holds is left as it is.
+        ' The list is rebuilt from the folder each time, so a deleted last file leaves it empty.
+        ListbWavefiles.Items.Clear()
         If files.Count = 0 Then
 
         Else
 
-            ListbWavefiles.Items.Clear()
 
             For idx = 0 To files.Count - 1
 
-                tmpStr = Replace(files(idx), My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Tech Speech\Wave Files\", "")
+                tmpStr = IO.Path.GetFileName(files(idx))
                 tmpStr = Replace(tmpStr, ".wav", "")
                 ListbWavefiles.Items.Add(tmpStr)
 
@@ -123,13 +123,14 @@ Partial Public Class frmMain
             RecoContext = New SpSharedRecoContext()
             Grammar = RecoContext.CreateGrammar(1)
             Grammar.DictationLoad()
-            m_bRecoRunning = True
-            Grammar.DictationSetState(SpeechRuleState.SGDSActive)
         End If
 
         If (m_bRecoRunning) Then
             m_bRecoRunning = False
             Grammar.DictationSetState(SpeechRuleState.SGDSInactive)
+        Else
+            m_bRecoRunning = True
+            Grammar.DictationSetState(SpeechRuleState.SGDSActive)
         End If
 
     End Sub

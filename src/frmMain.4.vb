@@ -46,7 +46,7 @@ Partial Public Class frmMain
             txtEditwindow.Text = App.Selection.Text
         End If
 
-        txtEditwindow.Text() = txtEditwindow.Text = (doc.Content)
+        txtEditwindow.Text = (doc.Content)
         ' Close(False) discards the scratch document without a save prompt. Quit ends the hidden
         ' Word instance.
         doc.Close(False)

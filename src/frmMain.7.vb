@@ -195,7 +195,7 @@ Partial Public Class frmMain
         If frmOptions.Check2.Checked = True Then Check.Hide()
     End Sub
 
-    Private Sub Voice_EndStream(ByVal StreamNumber As Integer, ByVal StreamPosition As Object)
+    Private Sub Voice_EndStream(ByVal StreamNumber As Integer, ByVal StreamPosition As Object) Handles Voice.EndStream
         ' After speech ends the whole text is selected, and the pause flag is kept as it is.
         txtEditwindow.SelectionStart = 0
         txtEditwindow.SelectionLength = Len(txtEditwindow.Text)
@@ -203,13 +203,13 @@ Partial Public Class frmMain
         SetSpeakingState(False, m_bPaused)
     End Sub
 
-    Private Sub Voice_StartStream(ByVal StreamNumber As Integer, ByVal StreamPosition As Object)
+    Private Sub Voice_StartStream(ByVal StreamNumber As Integer, ByVal StreamPosition As Object) Handles Voice.StartStream
 
         ' Set speaking state to true
         SetSpeakingState(True, m_bPaused)
     End Sub
 
-    Private Sub Voice_VoiceChange(ByVal StreamNumber As Integer, ByVal StreamPosition As Object, ByVal VoiceObjectToken As SpObjectToken)
+    Private Sub Voice_VoiceChange(ByVal StreamNumber As Integer, ByVal StreamPosition As Object, ByVal VoiceObjectToken As SpObjectToken) Handles Voice.VoiceChange
         Dim i As Integer
         On Error Resume Next
         For i = 0 To (frmOptions.VoiceCB.Items.Count - 1)
@@ -226,7 +226,7 @@ Partial Public Class frmMain
     ''' CharacterPosition is an offset into the text being spoken. It marks the right word only when
     ''' that text is the edit box contents, not clipboard text spoken from F2.
     ''' </summary>
-    Private Sub Voice_Word(ByVal StreamNumber As Integer, ByVal StreamPosition As Object, ByVal CharacterPosition As Integer, ByVal Length As Integer)
+    Private Sub Voice_Word(ByVal StreamNumber As Integer, ByVal StreamPosition As Object, ByVal CharacterPosition As Integer, ByVal Length As Integer) Handles Voice.Word
         ' Select word being spoken
         txtEditwindow.SelectionStart = CharacterPosition
         txtEditwindow.SelectionLength = Length

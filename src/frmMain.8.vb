@@ -285,7 +285,7 @@ Partial Public Class frmMain
         Shell("RunDll32.exe shell32.dll,Control_RunDLL mmsys.cpl", AppWinStyle.MinimizedFocus)
     End Sub
 
-    Private Sub RecoContext_Recognition(ByVal StreamNumber As Integer, ByVal StreamPosition As Object, ByVal RecognitionType As SpeechLib.SpeechRecognitionType, ByVal Result As SpeechLib.ISpeechRecoResult)
+    Private Sub RecoContext_Recognition(ByVal StreamNumber As Integer, ByVal StreamPosition As Object, ByVal RecognitionType As SpeechLib.SpeechRecognitionType, ByVal Result As SpeechLib.ISpeechRecoResult) Handles RecoContext.Recognition
 
         Dim RetStr As String 'String used in text box
         ' Start element 0 and count -1 take every element of the phrase. True applies display
@@ -427,7 +427,7 @@ ErrHandler:
             ' Reloads from the file just written so the list shows what is actually stored.
             LoadReminder()
         End If
-        If TabControl1.SelectedTab.Text = "Short Cuts" Then
+        If TabControl1.SelectedTab.Text = "Voice Commands" Then
             If lbShortCuts.SelectedItem = "" Then Exit Sub 'Dont want to add an empty line!!
             lbShortCuts.Items.Remove(lbShortCuts.SelectedItem)
             strFile = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Tech Speech\short cuts.txt"
