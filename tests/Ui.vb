@@ -80,7 +80,7 @@ Public Module Ui
     ''' Fresh settings and Documents, then the main window shown (its Load run). Setup writes the
     ''' files that Load reads; use counts are stored before the start to reach the trial gate.
     ''' </summary>
-    Public Function Start(Optional ByVal setup As Action = Nothing) As frmMain
+    Public Function Start(Optional ByVal setup As Action = Nothing, Optional ByVal fresh As Boolean = True) As frmMain
         Tech_Speech.My.MyProject.Forms.frmMain = Nothing
         Tech_Speech.My.MyProject.Forms.frmOptions = Nothing
         Tech_Speech.My.MyProject.Forms.frmReminder = Nothing
@@ -90,15 +90,23 @@ Public Module Ui
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
             If f.Name = "Check" Then f.Dispose()
         Next
-        Try
-            DeleteSetting(Product)
-        Catch ex As ArgumentException
-        End Try
-        If Directory.Exists(Docs) Then Directory.Delete(Docs, True)
+        If fresh Then
+            Try
+                DeleteSetting(Product)
+            Catch ex As ArgumentException
+            End Try
+            If Directory.Exists(Docs) Then Directory.Delete(Docs, True)
+        End If
         If setup IsNot Nothing Then setup()
         Main.Show()
         Assert.True(WaitFor(Function() Main.Visible AndAlso Main.FormLoading))
         Return Main
+    End Function
+
+    ''' <summary>What the character's window shows: its name and what it is saying.</summary>
+    Public Function Says() As String
+        Dim w As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Name = "Check" AndAlso x.Visible)
+        Return If(w Is Nothing, "", w.Controls(0).Text)
     End Function
 
     Public Sub Write(ByVal name As String, ByVal ParamArray lines As String())
