@@ -144,9 +144,10 @@ Public Module Ui
                 For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
                     If Not f.Visible OrElse handled.Contains(f) Then Continue For
                     Dim kind As String = f.GetType().Name
-                    If kind = "MessageBoxForm" Then
+                    If kind = "MessageBoxForm" OrElse (f.Modal AndAlso kind <> "DialogForm") Then
                         handled.Add(f)
-                        shown.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                        Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                        shown.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
                         Dim b As Button = Find(Of Button)(f, Function(x) answers.Contains(x.Text.Replace("&", "")))
                         If b Is Nothing Then b = Find(Of Button)(f, Function(x) True)
                         b.PerformClick()
