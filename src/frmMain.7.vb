@@ -428,6 +428,7 @@ Partial Public Class frmMain
                     ' if user chooses not to paste over.
                     txtEditwindow.SelectionStart = _
                         (txtEditwindow.SelectionStart + txtEditwindow.SelectionLength)
+                    txtEditwindow.SelectionLength = 0
                 End If
             End If
 
