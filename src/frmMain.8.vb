@@ -38,10 +38,11 @@ Partial Public Class frmMain
         ' The item reads "date - text", and the split is at the first "-". For "01/02/2024 - Call
         ' Bob" Result is 12, so Right keeps the last 21 - 12 - 1 = 8 characters, "Call Bob".
         Dim txt As Object = Microsoft.VisualBasic.Right(listbSavedReminders.SelectedItem.ToString(), Len(listbSavedReminders.SelectedItem.ToString()) - Result - 1)
-        ' Left keeps the 11 characters before the hyphen, trailing space included. A date shown
-        ' with hyphens would split inside the date, so the date part must not contain "-".
+        ' Left keeps the 11 characters before the hyphen, trailing space included, which CDate
+        ' accepts. A date shown with hyphens would split inside the date, so the date part must
+        ' not contain "-".
         Dim Date1 As Object = Microsoft.VisualBasic.Left(listbSavedReminders.SelectedItem.ToString(), CInt(Result) - 1)
-        DPSelectDate.Text = CType(Date1, String)
+        DPSelectDate.Value = CDate(Date1)
         txtRemindertosay.Text = CType(txt, String)
     End Sub
 
