@@ -154,6 +154,19 @@ Partial Public Class frmMain
         If Not My.Computer.Network.IsAvailable Then
             MsgBox("You must first connect to the internet.", MsgBoxStyle.Information, "Conection not found.")
         ElseIf My.Application.IsNetworkDeployed Then
+            UpdateDeployment()
+        Else
+            MsgBox("Application is not ClickOnce deployed", MsgBoxStyle.Information, "No updates")
+        End If
+
+
+    End Sub
+
+    ''' <summary>
+    ''' Kept apart from the menu handler: a runtime without ClickOnce (Mono) cannot compile a method
+    ''' that uses ApplicationDeployment, and the handler must still give its messages there.
+    ''' </summary>
+    Private Sub UpdateDeployment()
             If My.Application.Deployment.CheckForUpdate Then
                 msg = MsgBox("Update is available for download. Would you like to update now?", MsgBoxStyle.YesNo, "Update Found")
                 If msg = vbYes Then
@@ -165,11 +178,6 @@ Partial Public Class frmMain
             Else
                 MsgBox("No updates are available for download", MsgBoxStyle.Information, "No updates")
             End If
-        Else
-            MsgBox("Application is not ClickOnce deployed", MsgBoxStyle.Information, "No updates")
-        End If
-
-
     End Sub
 
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
