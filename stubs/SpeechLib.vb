@@ -263,16 +263,18 @@ Namespace SpeechLib
                 p.WaitForExit()
                 AudioOutputStream.AddWave(File.ReadAllBytes(tmp))
                 File.Delete(tmp)
-                jobs.Enqueue(job)
-                Do While jobs.Count > 0
-                    Stepping(True)
-                Loop
+                RaiseEvent StartStream(job.Number, 0)
+                RaiseEvent VoiceChange(job.Number, 0, job.Voice)
+                For Each w As Match In job.Words
+                    RaiseEvent Word(job.Number, 0, w.Index, w.Length)
+                Next
+                RaiseEvent EndStream(job.Number, 0)
                 Return job.Number
             End If
             jobs.Enqueue(job)
             If (Flags And SpeechVoiceSpeakFlags.SVSFlagsAsync) = 0 Then
                 Do While jobs.Count > 0 OrElse current IsNot Nothing
-                    Stepping(False)
+                    Stepping()
                     If current IsNot Nothing Then current.WaitForExit()
                 Loop
             Else
@@ -283,12 +285,12 @@ Namespace SpeechLib
         End Function
 
         Private Sub pump_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles pump.Tick
-            If Not paused Then Stepping(False)
+            If Not paused Then Stepping()
             If jobs.Count = 0 AndAlso current Is Nothing Then pump.Stop()
         End Sub
 
         ''' <summary>One step: waits on the word being spoken, else starts the next word or stream.</summary>
-        Private Sub Stepping(ByVal silent As Boolean)
+        Private Sub Stepping()
             If current IsNot Nothing Then
                 If Not current.HasExited Then Exit Sub
                 current.Dispose()
@@ -308,7 +310,7 @@ Namespace SpeechLib
             End If
             Dim w As Match = job.Words.Dequeue()
             RaiseEvent Word(job.Number, 0, w.Index, w.Length)
-            If Not silent Then current = Espeak.Start(w.Value, Arguments())
+            current = Espeak.Start(w.Value, Arguments())
         End Sub
 
         Private Sub Purge()

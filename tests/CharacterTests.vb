@@ -123,6 +123,7 @@ Public Class CharacterTests
                 AxAgent.Hear("Reminder Week")
                 AxAgent.Hear("Reminder Today")
                 Assert.Equal({Date.Today.AddDays(3).ToShortDateString() & " Soon", Date.Today.ToShortDateString() & " Now"}, shown)
+                Assert.True(WaitFor(Function() Says() = "Robby: Now"))
             End Sub)
     End Sub
 
