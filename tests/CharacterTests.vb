@@ -9,7 +9,11 @@ Public Class CharacterTests
     <Fact>
     Public Sub CharacterChosenInOptionsIsLoadedThroughDirpaths()
         Run(Sub()
-                Dim f As frmMain = Start(Sub() SaveSetting(Product, "Character", "Name", "Robby the Robot"))
+                Start()
+                Options.Combo1.SelectedItem = "Robby the Robot"
+                Assert.NotNull(Options.PictureBox1.Image)
+                Assert.Equal("Robby the Robot", GetSetting(Product, "Character", "Name"))
+                Dim f As frmMain = Start(fresh:=False)
                 Assert.NotNull(f.Check)
                 Assert.Equal("Robby the Robot", Options.Combo1.Text)
                 f.Check.Show()
