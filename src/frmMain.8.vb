@@ -167,17 +167,17 @@ Partial Public Class frmMain
     ''' that uses ApplicationDeployment, and the handler must still give its messages there.
     ''' </summary>
     Private Sub UpdateDeployment()
-            If My.Application.Deployment.CheckForUpdate Then
-                msg = MsgBox("Update is available for download. Would you like to update now?", MsgBoxStyle.YesNo, "Update Found")
-                If msg = vbYes Then
-                    ' The downloaded version is used on the next start of the application.
-                    My.Application.Deployment.Update()
-                Else
-                    Exit Sub
-                End If
+        If My.Application.Deployment.CheckForUpdate Then
+            msg = MsgBox("Update is available for download. Would you like to update now?", MsgBoxStyle.YesNo, "Update Found")
+            If msg = vbYes Then
+                ' The downloaded version is used on the next start of the application.
+                My.Application.Deployment.Update()
             Else
-                MsgBox("No updates are available for download", MsgBoxStyle.Information, "No updates")
+                Exit Sub
             End If
+        Else
+            MsgBox("No updates are available for download", MsgBoxStyle.Information, "No updates")
+        End If
     End Sub
 
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click

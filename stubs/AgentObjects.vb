@@ -9,7 +9,7 @@ Imports System.Text.RegularExpressions
 Namespace AgentObjects
 
     Public Interface IAgentCtlCommandsEx
-        Function Add(ByVal Name As String, Optional ByVal Caption As Object = Nothing, Optional ByVal Voice As Object = Nothing, Optional ByVal Enabled As Object = True, Optional ByVal Visible As Object = True) As Object
+        Function Add(ByVal Name As String, Optional ByVal Caption As Object = Nothing, Optional ByVal Voice As Object = Nothing) As Object
     End Interface
 
     Public Interface IAgentCtlCharacterEx
@@ -28,7 +28,6 @@ Namespace AgentObjects
     Public Class AgentUserInput
         Public Property Name As String
         Public Property Confidence As Integer
-        Public Property Voice As String
     End Class
 
     Friend Class AgentCommands
@@ -36,7 +35,7 @@ Namespace AgentObjects
 
         Public ReadOnly Voices As New Dictionary(Of String, String)
 
-        Public Function Add(ByVal Name As String, Optional ByVal Caption As Object = Nothing, Optional ByVal Voice As Object = Nothing, Optional ByVal Enabled As Object = True, Optional ByVal Visible As Object = True) As Object Implements IAgentCtlCommandsEx.Add
+        Public Function Add(ByVal Name As String, Optional ByVal Caption As Object = Nothing, Optional ByVal Voice As Object = Nothing) As Object Implements IAgentCtlCommandsEx.Add
             If Voices.ContainsKey(Name) Then Throw New ArgumentException("A command named " & Name & " is already there.")
             Voices.Add(Name, CStr(If(Voice, "")))
             Return Name
@@ -272,7 +271,7 @@ Namespace AxAgentObjects
                 End If
                 For Each c As AgentObjects.AgentCharacter In agent.Characters.Loaded.Values.ToArray()
                     If Not c.Listening Then Continue For
-                    Dim input As New AgentObjects.AgentUserInput With {.Name = c.CommandFor(phrase), .Confidence = confidence, .Voice = phrase}
+                    Dim input As New AgentObjects.AgentUserInput With {.Name = c.CommandFor(phrase), .Confidence = confidence}
                     agent.OnCommand(input)
                 Next
             Next

@@ -32,7 +32,7 @@ Namespace IWshRuntimeLibrary
     End Class
 
     Public Class WshShortcut
-        Public ReadOnly Property FullName As String
+        Private ReadOnly linkPath As String
         Public Property TargetPath As String = ""
         Public Property WindowStyle As Integer = 1
         Public Property WorkingDirectory As String = ""
@@ -40,11 +40,11 @@ Namespace IWshRuntimeLibrary
         Public Property IconLocation As String = ""
 
         Friend Sub New(ByVal fullName As String)
-            Me.FullName = fullName
+            linkPath = fullName
         End Sub
 
         Public Sub Save()
-            Dim target As String = FullName
+            Dim target As String = linkPath
             If Path.DirectorySeparatorChar = "/"c Then target = target.Replace("\"c, "/"c)
             File.WriteAllLines(target, New String() {"[Shortcut]", "TargetPath=" & TargetPath,
                 "WindowStyle=" & WindowStyle, "WorkingDirectory=" & WorkingDirectory,
