@@ -37,7 +37,7 @@ Partial Public Class frmMain
 
         SaveSetting(My.Application.Info.ProductName, "StartUp", "ACharacter", frmOptions.CheckBox1.Checked)
 
-        SaveSetting(My.Application.Info.ProductName, "StartUp", "HCharacter", frmOptions.CheckBox6.Checked)
+        SaveSetting(My.Application.Info.ProductName, "StartUp", "HCharacterIdle", frmOptions.CheckBox6.Checked)
 
         SaveSetting(My.Application.Info.ProductName, "StartUp", "Hide", frmOptions.CheckBox3.Checked)
 
@@ -49,7 +49,7 @@ Partial Public Class frmMain
 
         SaveSetting(My.Application.Info.ProductName, "StartUp", "RW", frmOptions.NumericUpDown4.Value)
 
-        SaveSetting(My.Application.Info.ProductName, "StartUp", "Delay", frmOptions.NumericUpDown4.Value)
+        SaveSetting(My.Application.Info.ProductName, "StartUp", "Delay", frmOptions.NumericUpDown5.Value)
 
         SaveSetting(My.Application.Info.ProductName, "StartUp", "DelayOption", frmOptions.CheckBox4.Checked)
 

@@ -218,7 +218,7 @@ Err_Handler:
         frmOptions.CheckBox2.Checked = GetSetting(My.Application.Info.ProductName, "StartUp", "Reminder", False)
         frmOptions.CheckBox3.Checked = GetSetting(My.Application.Info.ProductName, "StartUp", "Hide", False)
         frmOptions.CheckBox1.Checked = GetSetting(My.Application.Info.ProductName, "StartUp", "ACharacter", False)
-        frmOptions.CheckBox6.Checked = GetSetting(My.Application.Info.ProductName, "StartUp", "HCharacter", False)
+        frmOptions.CheckBox6.Checked = GetSetting(My.Application.Info.ProductName, "StartUp", "HCharacterIdle", False)
         If frmOptions.CheckBox3.Checked = True Then
             Me.Hide()
         End If
@@ -226,7 +226,7 @@ Err_Handler:
         frmOptions.NumericUpDown2.Value = GetSetting(My.Application.Info.ProductName, "StartUp", "RL", 0)
         frmOptions.NumericUpDown3.Value = GetSetting(My.Application.Info.ProductName, "StartUp", "RH", 0)
         frmOptions.NumericUpDown4.Value = GetSetting(My.Application.Info.ProductName, "StartUp", "RW", 0)
-        frmOptions.NumericUpDown4.Value = GetSetting(My.Application.Info.ProductName, "StartUp", "Delay", 500)
+        frmOptions.NumericUpDown5.Value = GetSetting(My.Application.Info.ProductName, "StartUp", "Delay", 500)
         frmOptions.CheckBox4.Checked = GetSetting(My.Application.Info.ProductName, "StartUp", "DelayOption", False)
         frmOptions.CheckBox5.Checked = GetSetting(My.Application.Info.ProductName, "StartUp", "UseSpeech", True)
 

@@ -50,6 +50,8 @@ Partial Class frmOptions
         Me.NumericUpDown3 = New System.Windows.Forms.NumericUpDown
         Me.Label10 = New System.Windows.Forms.Label
         Me.NumericUpDown4 = New System.Windows.Forms.NumericUpDown
+        Me.Label11 = New System.Windows.Forms.Label
+        Me.NumericUpDown5 = New System.Windows.Forms.NumericUpDown
         CType(Me.RateSldr, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.VolumeSldr, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -57,6 +59,7 @@ Partial Class frmOptions
         CType(Me.NumericUpDown2, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.NumericUpDown3, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.NumericUpDown4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.NumericUpDown5, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'Option1
@@ -301,22 +304,38 @@ Partial Class frmOptions
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(130, 16)
         Me.Label10.TabIndex = 29
-        Me.Label10.Text = "Reminder delay (ms)"
+        Me.Label10.Text = "Reminder width"
         '
         'NumericUpDown4
         '
-        Me.NumericUpDown4.Maximum = New Decimal(600000)
-        Me.NumericUpDown4.Increment = New Decimal(100)
+        Me.NumericUpDown4.Maximum = New Decimal(10000)
         Me.NumericUpDown4.Location = New System.Drawing.Point(410, 322)
         Me.NumericUpDown4.Name = "NumericUpDown4"
         Me.NumericUpDown4.Size = New System.Drawing.Size(100, 20)
         Me.NumericUpDown4.TabIndex = 30
         '
+        'Label11
+        '
+        Me.Label11.Location = New System.Drawing.Point(270, 350)
+        Me.Label11.Name = "Label11"
+        Me.Label11.Size = New System.Drawing.Size(130, 16)
+        Me.Label11.TabIndex = 31
+        Me.Label11.Text = "Reminder delay (ms)"
+        '
+        'NumericUpDown5
+        '
+        Me.NumericUpDown5.Maximum = New Decimal(600000)
+        Me.NumericUpDown5.Increment = New Decimal(100)
+        Me.NumericUpDown5.Location = New System.Drawing.Point(410, 348)
+        Me.NumericUpDown5.Name = "NumericUpDown5"
+        Me.NumericUpDown5.Size = New System.Drawing.Size(100, 20)
+        Me.NumericUpDown5.TabIndex = 32
+        '
         'frmOptions
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(530, 356)
+        Me.ClientSize = New System.Drawing.Size(530, 382)
         Me.Controls.Add(Me.Option1)
         Me.Controls.Add(Me.Option2)
         Me.Controls.Add(Me.Label1)
@@ -348,6 +367,8 @@ Partial Class frmOptions
         Me.Controls.Add(Me.NumericUpDown3)
         Me.Controls.Add(Me.Label10)
         Me.Controls.Add(Me.NumericUpDown4)
+        Me.Controls.Add(Me.Label11)
+        Me.Controls.Add(Me.NumericUpDown5)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.MaximizeBox = False
         Me.Name = "frmOptions"
@@ -360,6 +381,7 @@ Partial Class frmOptions
         CType(Me.NumericUpDown2, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.NumericUpDown3, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.NumericUpDown4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.NumericUpDown5, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -395,4 +417,6 @@ Partial Class frmOptions
     Friend WithEvents NumericUpDown3 As System.Windows.Forms.NumericUpDown
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents NumericUpDown4 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDown5 As System.Windows.Forms.NumericUpDown
 End Class

@@ -5,7 +5,7 @@ Public Class frmReminder
 
     Private Sub frmReminder_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         ' The delay option is in milliseconds.
-        If Me.Visible Then Timer1.Interval = Math.Max(1, CInt(frmOptions.NumericUpDown4.Value))
+        If Me.Visible Then Timer1.Interval = Math.Max(1, CInt(frmOptions.NumericUpDown5.Value))
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick

@@ -13,20 +13,21 @@ Public Class OptionsReminderTests
                 Assert.Equal("English (Great Britain)", f.Voice.Voice.GetDescription())
                 Assert.Equal(5, f.Voice.Rate)
                 Options.Option2.Checked = True
-                For Each box As CheckBox In {Options.Check2, Options.CheckBox1, Options.CheckBox4, Options.CheckBox6}
+                For Each box As CheckBox In {Options.Check2, Options.CheckBox1, Options.CheckBox4}
                     box.Checked = True
                 Next
                 Options.CheckBox5.Checked = False
                 Options.NumericUpDown1.Value = 10
                 Options.NumericUpDown2.Value = 20
                 Options.NumericUpDown3.Value = 30
-                Options.NumericUpDown4.Value = 1500
+                Options.NumericUpDown4.Value = 40
+                Options.NumericUpDown5.Value = 1500
                 f.SaveSettings()
                 Start(fresh:=False)
                 Assert.True(Options.Option2.Checked AndAlso Not Options.Option1.Checked)
-                Assert.True(Options.Check2.Checked AndAlso Options.CheckBox1.Checked AndAlso Options.CheckBox4.Checked AndAlso Options.CheckBox6.Checked)
+                Assert.True(Options.Check2.Checked AndAlso Options.CheckBox1.Checked AndAlso Options.CheckBox4.Checked AndAlso Not Options.CheckBox6.Checked)
                 Assert.False(Options.CheckBox5.Checked OrElse Options.Check1.Enabled)
-                Assert.Equal({10D, 20D, 30D, 1500D}, {Options.NumericUpDown1.Value, Options.NumericUpDown2.Value, Options.NumericUpDown3.Value, Options.NumericUpDown4.Value})
+                Assert.Equal({10D, 20D, 30D, 40D, 1500D}, {Options.NumericUpDown1.Value, Options.NumericUpDown2.Value, Options.NumericUpDown3.Value, Options.NumericUpDown4.Value, Options.NumericUpDown5.Value})
                 Assert.Equal("English (Great Britain)", Options.VoiceCB.Text)
                 Assert.Equal("English (Great Britain)", Main.Voice.Voice.GetDescription())
             End Sub)
@@ -37,7 +38,7 @@ Public Class OptionsReminderTests
         Run(Sub()
                 Dim f As frmMain = Start(Sub() Write("reminders.txt", Day(0) & "]Today", Day(3) & "]In three", Day(20) & "]In twenty", Day(40) & "]In forty"))
                 Options.Option2.Checked = True
-                Options.NumericUpDown4.Value = 100
+                Options.NumericUpDown5.Value = 100
                 Dim shown As New List(Of String)
                 Dim streams As Integer = 0
                 AddHandler Reminder.VisibleChanged, Sub() If Reminder.Visible Then shown.Add(Reminder.Label1.Text)
@@ -72,7 +73,7 @@ Public Class OptionsReminderTests
         Run(Sub()
                 Dim f As frmMain = Start(Sub() Write("reminders.txt", Day(0) & "]Stay"))
                 Options.CheckBox5.Checked = False
-                Options.NumericUpDown4.Value = 200
+                Options.NumericUpDown5.Value = 200
                 Dim watch As Stopwatch = Stopwatch.StartNew()
                 f.TodayToolStripMenuItem2.PerformClick()
                 Assert.InRange(watch.ElapsedMilliseconds, 150, 3000)
