@@ -11,8 +11,8 @@ Partial Public Class frmMain
 #End Region
 
     Public Sub CheckReminders(ByVal Task As String)
-        ' Errors are skipped, not raised. A date that CDate cannot parse, or a line with no "]",
-        ' does not stop the loop, and FileClose below is still reached.
+        ' Errors are skipped, not raised. A line with no "]", or whose date is no date, is passed
+        ' over without stopping the loop, and FileClose below is still reached.
         On Error Resume Next
         Dim sReminderFile As String
         Dim bFileExists As Boolean
@@ -34,8 +34,8 @@ Partial Public Class frmMain
         FileOpen(ifreefile, sReminderFile, OpenMode.Input)
         Do While Not EOF(ifreefile)
             sLine = LineInput(ifreefile)
-            ' Blank lines are skipped before parsing.
-            If sLine = "" Then Continue Do
+            ' Blank lines, and lines with no "]", are skipped before parsing.
+            If InStr(sLine, "]") = 0 Then Continue Do
             ' Each line is "date]text", split at the first "]". For "abc]xyz", istartpos is 4, so
             ' Right takes 7 - 4 = 3 characters ("xyz") and Left takes 3 ("abc").
             istartpos = InStr(1, sLine, "]")
@@ -43,7 +43,7 @@ Partial Public Class frmMain
             sDateOccurance = Microsoft.VisualBasic.Left(sLine, istartpos - 1)
             Select Case Task
                 Case "Reminder Today"
-                    If CDate(sDateOccurance) = Date.Today.Date Then
+                    If IsDate(sDateOccurance) AndAlso CDate(sDateOccurance) = Date.Today.Date Then
                         frmReminder.Label1.Text = sDateOccurance & " " & sText
                         frmReminder.Visible = True
                         frmReminder.Show()
@@ -131,7 +131,7 @@ Partial Public Class frmMain
                     For iCount = 1 To 7
                         sTempDate = Date.Today
                         IsWeekend = sTempDate.Date.AddDays(iCount)
-                        If CDate(sDateOccurance) = IsWeekend Then
+                        If IsDate(sDateOccurance) AndAlso CDate(sDateOccurance) = IsWeekend Then
                             frmReminder.Label1.Text = sDateOccurance & " " & sText
                             frmReminder.Visible = True
                             frmReminder.Show()
@@ -202,7 +202,7 @@ Partial Public Class frmMain
                     For iCount = 1 To 30
                         sTempDate = Date.Today
                         IsWeekend = sTempDate.Date.AddDays(iCount)
-                        If CDate(sDateOccurance) = IsWeekend Then
+                        If IsDate(sDateOccurance) AndAlso CDate(sDateOccurance) = IsWeekend Then
                             frmReminder.Label1.Text = sDateOccurance & " " & sText
                             frmReminder.Visible = True
                             frmReminder.Show()

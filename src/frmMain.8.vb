@@ -464,12 +464,11 @@ ErrHandler:
         'cycle through list
         For i As Integer = 0 To listbSavedReminders.Items.Count - 1
             NewFT = Replace(listbSavedReminders.Items(i), " - ", "]")
-            If listbSavedReminders.GetSelected(i) Then
+            ' A row whose text before "]" is no date is copied unchanged.
+            If listbSavedReminders.GetSelected(i) AndAlso IsDate(Split(NewFT, "]")(0)) Then
                 Dim start As Integer
                 Dim txt
                 Dim Date1 As Date
-                ' Each row must contain "]". If it does not, start is 0, Left gets -1 and throws,
-                ' and there is no handler here.
                 start = InStr(1, NewFT, "]", CompareMethod.Binary)
                 txt = Microsoft.VisualBasic.Right(NewFT, Len(NewFT) - start)
                 ' The date text is parsed and later printed with the current culture. For example
@@ -501,7 +500,8 @@ ErrHandler:
         'cycle through list
         For i As Integer = 0 To listbSavedReminders.Items.Count - 1
             NewFT = Replace(listbSavedReminders.Items(i), " - ", "]")
-            If listbSavedReminders.GetSelected(i) Then
+            ' A row whose text before "]" is no date is copied unchanged.
+            If listbSavedReminders.GetSelected(i) AndAlso IsDate(Split(NewFT, "]")(0)) Then
                 Dim start As Integer
                 Dim txt
                 Dim Date1 As Date

@@ -36,6 +36,23 @@ Public Class ListsTests
     End Sub
 
     <Fact>
+    Public Sub ARowThatIsNoDateIsWrittenBackUnchangedWhenAYearIsAddedOrTakenOff()
+        Run(Sub()
+                Dim d As String = CStr(New Date(2030, 3, 4))
+                Dim f As frmMain = Start(Sub() Write("reminders.txt", d & "]Call Bob", "someday]Broken"))
+                Dim file As String = Path.Combine(Docs, "reminders.txt")
+                f.listbSavedReminders.SelectedIndex = 0
+                f.DeleteYearToSelectedItemsToolStripMenuItem.PerformClick()
+                f.listbSavedReminders.SelectedIndex = 1
+                f.DeleteYearToSelectedItemsToolStripMenuItem.PerformClick()
+                Assert.Equal({CStr(New Date(2029, 3, 4)) & "]Call Bob", "someday]Broken"}, IO.File.ReadAllLines(file))
+                f.listbSavedReminders.SelectedIndex = 1
+                f.AddYearToItemToolStripMenuItem.PerformClick()
+                Assert.Equal({CStr(New Date(2029, 3, 4)) & "]Call Bob", "someday]Broken"}, IO.File.ReadAllLines(file))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AReminderWithEmptyTextIsRefused()
         Run(Sub()
                 Dim f As frmMain = Start()

@@ -57,14 +57,18 @@ Public Class OptionsReminderTests
     End Sub
 
     <Fact>
-    Public Sub ALineThatIsNoDateDoesNotStopTheLaterReminders()
+    Public Sub ALineThatIsNoDateIsPassedOverWithoutStoppingTheLaterReminders()
         Run(Sub()
                 Dim f As frmMain = Start(Sub() Write("reminders.txt", "someday]Broken", Day(0) & "]Later"))
                 Options.CheckBox5.Checked = False
+                Options.NumericUpDown5.Value = 100
                 Dim shown As New List(Of String)
                 AddHandler Reminder.VisibleChanged, Sub() If Reminder.Visible Then shown.Add(Reminder.Label1.Text)
                 f.TodayToolStripMenuItem2.PerformClick()
-                Assert.Equal(Day(0) & " Later", shown.Last())
+                Assert.Equal({Day(0) & " Later"}, shown)
+                shown.Clear()
+                f.WeekToolStripMenuItem.PerformClick()
+                Assert.Empty(shown)
             End Sub)
     End Sub
 
