@@ -96,12 +96,12 @@ Partial Public Class frmMain
 Err_Handler:
         If Err.Number <> 32755 Then     'CHECK IF CANCEL WAS SELECTED
             SetSpeakingState(False, m_bPaused)
+            ' Any error here means the wave file could not be written, e.g. another program holds it.
+            If Err.Number <> 0 Then
+                MsgBox(prompt:="File is in use. Please close the program currently using file.", buttons:=vbCritical, title:="File in use.")
+            End If
         Else
             'User selected Cancel
-            If Err.Number = 432 Then
-                MsgBox(prompt:="File is in use. Please close the program currently using file.", buttons:=vbCritical, title:="File in use.")
-            Else
-            End If
         End If
     End Sub
 

@@ -182,8 +182,9 @@ OkNext:
         FileClose(iFile)
 
 errHandle:
-        If Err.Number <> 32755 Then SetSpeakingState(False, m_bPaused) : Exit Sub
-        If Err.Number = 432 Then
+        FileClose(iFile)
+        If Err.Number <> 32755 Then SetSpeakingState(False, m_bPaused)
+        If Err.Number <> 0 And Err.Number <> 32755 Then
             x = MsgBox("File is in use. Please close the program currently using file.", MsgBoxStyle.Critical, "File in use.")
         Else
             Exit Sub
@@ -211,6 +212,7 @@ errHandle:
         Dim path As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Tech Speech\short cuts.txt"
         Dim iFile As Integer = FreeFile()
         FileOpen(iFile, path, OpenMode.Append)
+        If Err.Number <> 0 Then Exit Sub
         ' Each shortcut is stored as "word]path". LoadShortCut shows it with " - " in place of
         ' "]", and LoadCommands registers the part before the first "]".
         PrintLine(iFile, txtWordtolistenfor.Text & "]" & txtPathtoProgram.Text)

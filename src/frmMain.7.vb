@@ -361,6 +361,8 @@ Partial Public Class frmMain
         End If
         ' This uses fixed file number 1 rather than FreeFile.
         FileOpen(1, filename, OpenMode.Input)
+        ' A file that cannot be opened, e.g. one another program holds, leaves the editor as it is.
+        If Err.Number <> 0 Then Exit Sub
         Dim InLine As Object
         Do Until EOF(1)
             InLine = LineInput(1)

@@ -19,6 +19,11 @@ Public Class EditorTests
                 Assert.Equal("Enter text you wish spoken here.", f.txtEditwindow.Text)
                 Answering(Sub() f.OpenTextFileToolStripMenuItem.PerformClick(), {"OK"}, {source})
                 Assert.Equal("first" & vbCrLf & "second" & vbCrLf, f.txtEditwindow.Text)
+                f.txtEditwindow.Text = "kept"
+                Using held As New FileStream(source, FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+                    Answering(Sub() f.OpenTextFileToolStripMenuItem.PerformClick(), {"OK"}, {source})
+                End Using
+                Assert.Equal("kept", f.txtEditwindow.Text)
             End Sub)
     End Sub
 
@@ -30,6 +35,11 @@ Public Class EditorTests
                 f.txtEditwindow.Text = "kept text"
                 Answering(Sub() f.SaveToTextFileToolStripMenuItem.PerformClick(), {"OK"}, {target})
                 Assert.Equal("kept text" & vbLf, File.ReadAllText(target).Replace(vbCr, ""))
+                f.txtEditwindow.Text = "not saved"
+                Using held As New FileStream(target, FileMode.Open, FileAccess.Read, FileShare.None)
+                    Dim said As List(Of String) = Answering(Sub() f.SaveToTextFileToolStripMenuItem.PerformClick(), {"Yes", "OK"}, {target})
+                    Assert.Equal("File is in use. Please close the program currently using file.", said.Last())
+                End Using
             End Sub)
     End Sub
 

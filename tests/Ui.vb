@@ -155,7 +155,8 @@ Public Module Ui
                         handled.Add(f)
                         If fileQueue.Count > 0 Then
                             Find(Of ComboBox)(f, Function(x) x.DropDownStyle = ComboBoxStyle.DropDown).Text = fileQueue.Dequeue()
-                            Find(Of Button)(f, Function(x) x.Text.Replace("&", "") = "Save" OrElse x.Text.Replace("&", "") = "Open").PerformClick()
+                            ' Clicked after this tick, so a message box that the click shows is answered too.
+                            f.BeginInvoke(New MethodInvoker(AddressOf Find(Of Button)(f, Function(x) x.Text.Replace("&", "") = "Save" OrElse x.Text.Replace("&", "") = "Open").PerformClick))
                         Else
                             Find(Of Button)(f, Function(x) x.Text.Replace("&", "") = "Cancel").PerformClick()
                         End If

@@ -91,6 +91,18 @@ Public Class VoiceTests
     End Sub
 
     <Fact>
+    Public Sub AWaveFileThatAnotherProgramHoldsIsReported()
+        Run(Sub()
+                Dim f As frmMain = VoiceMode("Not saved")
+                Dim target As String = Path.Combine(Docs, "Wave Files", "held.wav")
+                Using held As New FileStream(target, FileMode.Create, FileAccess.ReadWrite, FileShare.None)
+                    Dim said As List(Of String) = Answering(Sub() f.SaveToWaveFileToolStripMenuItem.PerformClick(), {"Yes", "OK"}, {target})
+                    Assert.Equal("File is in use. Please close the program currently using file.", said.Last())
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub CancelledWaveSaveWritesNothing()
         Run(Sub()
                 Dim f As frmMain = VoiceMode("Nothing to keep")
