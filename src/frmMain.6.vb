@@ -272,6 +272,7 @@ Partial Public Class frmMain
     End Sub
 
     Public Sub HandelErrors(ByVal ErrorFound As String, ByVal ErrorNumber As Integer)
+        Dim ErrorDescription As String = Err.Description
         On Error Resume Next
         Dim ErrorLog As String
         Dim Findings As String
@@ -285,15 +286,15 @@ Partial Public Class frmMain
         ' The log is appended next to the executable. Each entry is a timestamp, the location, the
         ' number, the description and a blank line.
         ErrorLog = My.Application.Info.DirectoryPath & "\errorlog.log"
-        ' The description comes from the current Err object. The caller supplies only the location
-        ' and number.
-        Findings = MsgBox("Tech Speech generated an error!" & vbCrLf & vbCrLf & "Error Found In: " & TheErrorLocation & vbCrLf & "Error Number: " & TheErrorNumber & vbCrLf & "Error Description: " & Err.Description, vbInformation, "Error Information")
+        ' The description is the caller's error, kept before On Error cleared Err. The caller
+        ' supplies only the location and number.
+        Findings = MsgBox("Tech Speech generated an error!" & vbCrLf & vbCrLf & "Error Found In: " & TheErrorLocation & vbCrLf & "Error Number: " & TheErrorNumber & vbCrLf & "Error Description: " & ErrorDescription, vbInformation, "Error Information")
         iFreeFile = FreeFile()
         FileOpen(iFreeFile, ErrorLog, OpenMode.Append)
         PrintLine(iFreeFile, Date.Now)
         PrintLine(iFreeFile, "Error Found In: " & TheErrorLocation)
         PrintLine(iFreeFile, "Error Number: " & TheErrorNumber)
-        PrintLine(iFreeFile, "Error Description: " & Err.Description)
+        PrintLine(iFreeFile, "Error Description: " & ErrorDescription)
         PrintLine(iFreeFile, "")
         FileClose(iFreeFile)
 

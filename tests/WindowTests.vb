@@ -56,6 +56,23 @@ Public Class WindowTests
     End Sub
 
     <Fact>
+    Public Sub AnErrorIsShownAndLoggedWithItsDescription()
+        Run(Sub()
+                Dim f As frmMain = Start()
+                Dim said As List(Of String) = Nothing
+                Dim log As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "errorlog.log")
+                File.Delete(log)
+                Try
+                    Throw New IOException("Disk full")
+                Catch ex As IOException
+                    said = Answering(Sub() f.HandelErrors("SaveToText", 61), {"OK", "No"})
+                End Try
+                Assert.Contains("Error Description: Disk full", said(0))
+                Assert.Contains("Error Description: Disk full", File.ReadAllText(log))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ActivationRefusesAWrongNumber()
         Run(Sub()
                 Dim f As frmMain = Start(Sub() SaveSetting(Product, "StartUp", "Default", "20"))
