@@ -173,7 +173,7 @@ Partial Public Class frmMain
         Else
 
             lobjShortcut.TargetPath = My.Application.Info.DirectoryPath & "\" & _
-            My.Application.Info.AssemblyName & ".exe, 1"
+            My.Application.Info.AssemblyName & ".exe"
             ' A WindowStyle of 1 opens the window at its normal size.
             lobjShortcut.WindowStyle = 1
             lobjShortcut.WorkingDirectory = My.Application.Info.DirectoryPath

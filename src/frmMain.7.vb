@@ -39,11 +39,10 @@ Partial Public Class frmMain
                 End If
             Case "Time"
                 Dim CurrentTime As String
-                ' This yields only the "am" or "pm" suffix. Hour is 0 to 23 and Minute is not
-                ' padded, so 14:05 is spoken as "It is now 14:5pm".
-                CurrentTime = Format(TimeOfDay, "am/pm")
+                ' A 12-hour clock with padded minutes, so 14:05 is spoken as "It is now 2:05 PM".
+                CurrentTime = Format(TimeOfDay, "h:mm tt")
                 Check.Show()
-                Check.Speak("It is now " & System.DateTime.Now.Hour & ":" & System.DateTime.Now.Minute & CurrentTime)
+                Check.Speak("It is now " & CurrentTime)
             Case "Date"
                 Dim s As String
 
@@ -173,8 +172,8 @@ Partial Public Class frmMain
                     FileOpen(filenum, filename, OpenMode.Input)
                     Do Until EOF(filenum)
                         inputline = LineInput(filenum)
-                        ' Blank lines are skipped before splitting.
-                        If inputline = "" Then
+                        ' Blank lines, and lines with no "]", are skipped before splitting.
+                        If InStr(inputline, "]") = 0 Then
                             Continue Do
                         End If
                         vSplitLine = InStr(1, inputline, "]")

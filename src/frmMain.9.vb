@@ -54,7 +54,7 @@ Partial Public Class frmMain
         Dim FileName As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonProgramFiles) + "\Microsoft Shared\Speech\sapi.cpl"
 
         If My.Computer.FileSystem.FileExists(FileName) Then
-            Call Shell(FileName, AppWinStyle.MinimizedFocus)
+            Call Shell("RunDll32.exe shell32.dll,Control_RunDLL """ & FileName & """", AppWinStyle.MinimizedFocus)
         Else
             'Next, let's try the XP location of the control panel at "C:\Windows\system32\control.exe /name Microsoft.TextToSpeech"
             Dim sFile As String

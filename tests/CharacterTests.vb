@@ -53,7 +53,7 @@ Public Class CharacterTests
                 Assert.Equal("Tech Speech is Listening", f.ToolStripStatusLabel1.Text)
                 Assert.True(f.Timer1.Enabled)
                 AxAgent.Hear("Time")
-                Assert.True(WaitFor(Function() Says().StartsWith("Robby: It is now " & Date.Now.Hour & ":")))
+                Assert.True(WaitFor(Function() Text.RegularExpressions.Regex.IsMatch(Says(), "^Robby: It is now (1[0-2]|[1-9]):[0-5][0-9] (AM|PM|am|pm)$")), Says())
                 Listen(f)
                 Assert.Equal("Tech Speech is not Listening", f.ToolStripStatusLabel1.Text)
                 Assert.False(f.Timer1.Enabled)

@@ -23,7 +23,7 @@ Public Class ToolsTests
                 File.Delete(startUp)
                 f.DesktopToolStripMenuItem.PerformClick()
                 f.StartUpToolStripMenuItem.PerformClick()
-                Assert.Contains("TargetPath=" & AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c) & "\TechSpeech.exe, 1", File.ReadAllLines(desktop))
+                Assert.Contains("TargetPath=" & AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c) & "\TechSpeech.exe", File.ReadAllLines(desktop))
                 Assert.Equal(File.ReadAllText(desktop), File.ReadAllText(startUp))
                 File.WriteAllText(desktop, "mine")
                 f.DesktopToolStripMenuItem.PerformClick()
