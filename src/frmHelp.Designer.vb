@@ -33,7 +33,7 @@ Partial Class frmHelp
         Me.TopMenuToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolBarToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.OptionsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.TTSEngainsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.TTSVoiceEnginesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.CharactersToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.StartUpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.RemindersToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
@@ -43,8 +43,8 @@ Partial Class frmHelp
         Me.TextReadingToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.CreatingItemsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.RemindersToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ProgramToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.VoiceRectionsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.VoiceCommandsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.StartDictationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.UpdatesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ContactInformationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripSeparator
@@ -67,7 +67,7 @@ Partial Class frmHelp
         '
         'HelpMenuToolStripMenuItem
         '
-        Me.HelpMenuToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.InstallingToolStripMenuItem, Me.MoreTextToSpeechEnToolStripMenuItem, Me.WindowsVistaToolStripMenuItem, Me.MenusToolStripMenuItem, Me.OptionsToolStripMenuItem, Me.HotKeysToolStripMenuItem, Me.OpeningFilesToolStripMenuItem, Me.SavingFilesToolStripMenuItem, Me.TextReadingToolStripMenuItem, Me.CreatingItemsToolStripMenuItem, Me.VoiceRectionsToolStripMenuItem, Me.UpdatesToolStripMenuItem, Me.ContactInformationToolStripMenuItem, Me.ToolStripMenuItem2, Me.ExitToolStripMenuItem})
+        Me.HelpMenuToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.InstallingToolStripMenuItem, Me.MoreTextToSpeechEnToolStripMenuItem, Me.WindowsVistaToolStripMenuItem, Me.MenusToolStripMenuItem, Me.OptionsToolStripMenuItem, Me.HotKeysToolStripMenuItem, Me.OpeningFilesToolStripMenuItem, Me.SavingFilesToolStripMenuItem, Me.TextReadingToolStripMenuItem, Me.CreatingItemsToolStripMenuItem, Me.StartDictationToolStripMenuItem, Me.UpdatesToolStripMenuItem, Me.ContactInformationToolStripMenuItem, Me.ToolStripMenuItem2, Me.ExitToolStripMenuItem})
         Me.HelpMenuToolStripMenuItem.ForeColor = System.Drawing.Color.White
         Me.HelpMenuToolStripMenuItem.Image = CType(resources.GetObject("HelpMenuToolStripMenuItem.Image"), System.Drawing.Image)
         Me.HelpMenuToolStripMenuItem.Name = "HelpMenuToolStripMenuItem"
@@ -127,18 +127,18 @@ Partial Class frmHelp
         '
         'OptionsToolStripMenuItem
         '
-        Me.OptionsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TTSEngainsToolStripMenuItem, Me.CharactersToolStripMenuItem, Me.StartUpToolStripMenuItem, Me.RemindersToolStripMenuItem1})
+        Me.OptionsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TTSVoiceEnginesToolStripMenuItem, Me.CharactersToolStripMenuItem, Me.StartUpToolStripMenuItem, Me.RemindersToolStripMenuItem1})
         Me.OptionsToolStripMenuItem.Image = CType(resources.GetObject("OptionsToolStripMenuItem.Image"), System.Drawing.Image)
         Me.OptionsToolStripMenuItem.Name = "OptionsToolStripMenuItem"
         Me.OptionsToolStripMenuItem.Size = New System.Drawing.Size(233, 22)
         Me.OptionsToolStripMenuItem.Text = "Options"
         '
-        'TTSEngainsToolStripMenuItem
+        'TTSVoiceEnginesToolStripMenuItem
         '
-        Me.TTSEngainsToolStripMenuItem.Image = CType(resources.GetObject("TTSEngainsToolStripMenuItem.Image"), System.Drawing.Image)
-        Me.TTSEngainsToolStripMenuItem.Name = "TTSEngainsToolStripMenuItem"
-        Me.TTSEngainsToolStripMenuItem.Size = New System.Drawing.Size(170, 22)
-        Me.TTSEngainsToolStripMenuItem.Text = "TTS Voice Engines"
+        Me.TTSVoiceEnginesToolStripMenuItem.Image = CType(resources.GetObject("TTSVoiceEnginesToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.TTSVoiceEnginesToolStripMenuItem.Name = "TTSVoiceEnginesToolStripMenuItem"
+        Me.TTSVoiceEnginesToolStripMenuItem.Size = New System.Drawing.Size(170, 22)
+        Me.TTSVoiceEnginesToolStripMenuItem.Text = "TTS Voice Engines"
         '
         'CharactersToolStripMenuItem
         '
@@ -191,7 +191,7 @@ Partial Class frmHelp
         '
         'CreatingItemsToolStripMenuItem
         '
-        Me.CreatingItemsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RemindersToolStripMenuItem, Me.ProgramToolStripMenuItem})
+        Me.CreatingItemsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RemindersToolStripMenuItem, Me.VoiceCommandsToolStripMenuItem})
         Me.CreatingItemsToolStripMenuItem.Image = CType(resources.GetObject("CreatingItemsToolStripMenuItem.Image"), System.Drawing.Image)
         Me.CreatingItemsToolStripMenuItem.Name = "CreatingItemsToolStripMenuItem"
         Me.CreatingItemsToolStripMenuItem.Size = New System.Drawing.Size(233, 22)
@@ -204,19 +204,19 @@ Partial Class frmHelp
         Me.RemindersToolStripMenuItem.Size = New System.Drawing.Size(168, 22)
         Me.RemindersToolStripMenuItem.Text = "Reminders"
         '
-        'ProgramToolStripMenuItem
+        'VoiceCommandsToolStripMenuItem
         '
-        Me.ProgramToolStripMenuItem.Image = CType(resources.GetObject("ProgramToolStripMenuItem.Image"), System.Drawing.Image)
-        Me.ProgramToolStripMenuItem.Name = "ProgramToolStripMenuItem"
-        Me.ProgramToolStripMenuItem.Size = New System.Drawing.Size(168, 22)
-        Me.ProgramToolStripMenuItem.Text = "Voice Commands"
+        Me.VoiceCommandsToolStripMenuItem.Image = CType(resources.GetObject("VoiceCommandsToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.VoiceCommandsToolStripMenuItem.Name = "VoiceCommandsToolStripMenuItem"
+        Me.VoiceCommandsToolStripMenuItem.Size = New System.Drawing.Size(168, 22)
+        Me.VoiceCommandsToolStripMenuItem.Text = "Voice Commands"
         '
-        'VoiceRectionsToolStripMenuItem
+        'StartDictationToolStripMenuItem
         '
-        Me.VoiceRectionsToolStripMenuItem.Image = CType(resources.GetObject("VoiceRectionsToolStripMenuItem.Image"), System.Drawing.Image)
-        Me.VoiceRectionsToolStripMenuItem.Name = "VoiceRectionsToolStripMenuItem"
-        Me.VoiceRectionsToolStripMenuItem.Size = New System.Drawing.Size(233, 22)
-        Me.VoiceRectionsToolStripMenuItem.Text = "Start Dictation"
+        Me.StartDictationToolStripMenuItem.Image = CType(resources.GetObject("StartDictationToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.StartDictationToolStripMenuItem.Name = "StartDictationToolStripMenuItem"
+        Me.StartDictationToolStripMenuItem.Size = New System.Drawing.Size(233, 22)
+        Me.StartDictationToolStripMenuItem.Text = "Start Dictation"
         '
         'UpdatesToolStripMenuItem
         '
@@ -289,7 +289,7 @@ Partial Class frmHelp
     Friend WithEvents OptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HotKeysToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TextReadingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents VoiceRectionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StartDictationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SavingFilesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OpeningFilesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HowToInstallToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -300,8 +300,8 @@ Partial Class frmHelp
     Friend WithEvents ToolBarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
     Friend WithEvents RemindersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ProgramToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents TTSEngainsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VoiceCommandsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TTSVoiceEnginesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CharactersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents StartUpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents RemindersToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem

@@ -88,18 +88,12 @@ Public Class frmHelp
         WebBrowser1.Navigate(urlPage)
     End Sub
 
-    ''' <summary>
-    ''' This item is labelled Voice Commands in the menu, which is why it opens voicecommands.htm.
-    ''' </summary>
-    Private Sub ProgramToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProgramToolStripMenuItem.Click
+    Private Sub VoiceCommandsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VoiceCommandsToolStripMenuItem.Click
         Dim urlPage As String = My.Application.Info.DirectoryPath & "\help\voicecommands.htm"
         WebBrowser1.Navigate(urlPage)
     End Sub
 
-    ''' <summary>
-    ''' This item is labelled Start Dictation in the menu, which is why it opens dictation.htm.
-    ''' </summary>
-    Private Sub VoiceRectionsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VoiceRectionsToolStripMenuItem.Click
+    Private Sub StartDictationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StartDictationToolStripMenuItem.Click
         Dim urlPage As String = My.Application.Info.DirectoryPath & "\help\dictation.htm"
         WebBrowser1.Navigate(urlPage)
     End Sub
@@ -124,7 +118,7 @@ Public Class frmHelp
         WebBrowser1.Navigate(urlPage)
     End Sub
 
-    Private Sub TTSEngainsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TTSEngainsToolStripMenuItem.Click
+    Private Sub TTSVoiceEnginesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TTSVoiceEnginesToolStripMenuItem.Click
         Dim urlPage As String = My.Application.Info.DirectoryPath & "\help\ttsvoiceengines.htm"
         WebBrowser1.Navigate(urlPage)
     End Sub

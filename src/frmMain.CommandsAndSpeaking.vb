@@ -469,7 +469,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub ReadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PauseToolStripMenuItem.Click
+    Private Sub PauseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PauseToolStripMenuItem.Click
         ' In character mode the Pause menu stops the character instead of pausing it.
         If frmOptions.Option1.Checked = True Then
             Check.Stop()

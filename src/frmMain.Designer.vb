@@ -37,7 +37,7 @@ Partial Class frmMain
         Me.ReadToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
         Me.PauseToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.StopToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.HidemToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.HideF5ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.LookUpWordToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.Help = New System.Windows.Forms.ToolStripMenuItem
         Me.HelpToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
@@ -308,7 +308,7 @@ Partial Class frmMain
         '
         'HotKeys
         '
-        Me.HotKeys.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ReadToolStripMenuItem1, Me.PauseToolStripMenuItem, Me.StopToolStripMenuItem, Me.HidemToolStripMenuItem, Me.LookUpWordToolStripMenuItem})
+        Me.HotKeys.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ReadToolStripMenuItem1, Me.PauseToolStripMenuItem, Me.StopToolStripMenuItem, Me.HideF5ToolStripMenuItem, Me.LookUpWordToolStripMenuItem})
         Me.HotKeys.ForeColor = System.Drawing.Color.White
         Me.HotKeys.Name = "HotKeys"
         Me.HotKeys.Size = New System.Drawing.Size(66, 20)
@@ -335,12 +335,12 @@ Partial Class frmMain
         Me.StopToolStripMenuItem.Size = New System.Drawing.Size(171, 22)
         Me.StopToolStripMenuItem.Text = "Stop     F4"
         '
-        'HidemToolStripMenuItem
+        'HideF5ToolStripMenuItem
         '
-        Me.HidemToolStripMenuItem.Image = CType(resources.GetObject("HidemToolStripMenuItem.Image"), System.Drawing.Image)
-        Me.HidemToolStripMenuItem.Name = "HidemToolStripMenuItem"
-        Me.HidemToolStripMenuItem.Size = New System.Drawing.Size(171, 22)
-        Me.HidemToolStripMenuItem.Text = "Hide     F5"
+        Me.HideF5ToolStripMenuItem.Image = CType(resources.GetObject("HideF5ToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.HideF5ToolStripMenuItem.Name = "HideF5ToolStripMenuItem"
+        Me.HideF5ToolStripMenuItem.Size = New System.Drawing.Size(171, 22)
+        Me.HideF5ToolStripMenuItem.Text = "Hide     F5"
         '
         'LookUpWordToolStripMenuItem
         '

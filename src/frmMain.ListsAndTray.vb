@@ -46,7 +46,7 @@ Partial Public Class frmMain
         txtRemindertosay.Text = CType(txt, String)
     End Sub
 
-    Private Sub ListBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles listbSavedReminders.MouseDown
+    Private Sub listbSavedReminders_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles listbSavedReminders.MouseDown
         If e.Button = MouseButtons.Right Then
             ' Items 1 and 2 change the year of a reminder, so they are enabled only on the tab
             ' whose text is exactly "Reminders". Only item 0 (delete) stays on elsewhere.
@@ -118,7 +118,7 @@ Partial Public Class frmMain
 
 
 
-    Private Sub MainTxtBox_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txtEditwindow.KeyDown
+    Private Sub txtEditwindow_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txtEditwindow.KeyDown
 
         If CheckBox1.Checked = True Then
             ' KeyData matches plain Enter only. Shift+Enter or Ctrl+Enter adds no speech.
@@ -131,7 +131,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub MainTxtBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtEditwindow.TextChanged
+    Private Sub txtEditwindow_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtEditwindow.TextChanged
 
     End Sub
 
@@ -204,7 +204,7 @@ Partial Public Class frmMain
         CreateShortCut(2) ' Start up
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butPathtoProgram.Click
+    Private Sub butPathtoProgram_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butPathtoProgram.Click
         Dim Dummy As Object
 
         'Add Dialoge Properties
@@ -230,11 +230,11 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub NotifyIcon1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NotifyITechSpeeh.Click
+    Private Sub NotifyITechSpeeh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NotifyITechSpeeh.Click
 
     End Sub
 
-    Private Sub NotifyIcon1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NotifyITechSpeeh.MouseDoubleClick
+    Private Sub NotifyITechSpeeh_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NotifyITechSpeeh.MouseDoubleClick
         ' A double click on the tray icon toggles between showing and hiding the form.
         If Me.Visible = True Then
             Me.Hide()
@@ -245,7 +245,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub NotifyIcon1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NotifyITechSpeeh.MouseMove
+    Private Sub NotifyITechSpeeh_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NotifyITechSpeeh.MouseMove
 
         ' Keeps the two tray menu items in step with whether the form is shown, so only the one
         ' that applies can be chosen.
@@ -271,7 +271,7 @@ Partial Public Class frmMain
         Me.Show()
     End Sub
 
-    Private Sub HideF5ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HidemToolStripMenuItem.Click
+    Private Sub HideF5ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HideF5ToolStripMenuItem.Click
         Me.Hide()
     End Sub
 
@@ -319,11 +319,11 @@ Partial Public Class frmMain
         End
     End Sub
 
-    Private Sub FileMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FileToolStripMenuItem.Click
+    Private Sub FileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FileToolStripMenuItem.Click
 
     End Sub
 
-    Private Sub Edit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditToolStripMenuItem.Click
+    Private Sub EditToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditToolStripMenuItem.Click
 
     End Sub
 

@@ -20,7 +20,7 @@ Public Class ListsTests
                 Click(f.listbSavedReminders, "listbSavedReminders_Click")
                 Assert.Equal("Pay rent", f.txtRemindertosay.Text)
                 Assert.Equal(New Date(2030, 3, 4), f.DPSelectDate.Value.Date)
-                Click(f.listbSavedReminders, "ListBox1_MouseDown", Right)
+                Click(f.listbSavedReminders, "listbSavedReminders_MouseDown", Right)
                 Assert.True(f.ContextMenuStrip2.Items(1).Enabled)
                 f.AddYearToItemToolStripMenuItem.PerformClick()
                 Assert.Equal({d & "]Call Bob", CStr(New Date(2031, 3, 4)) & "]Pay rent"}, IO.File.ReadAllLines(file))

@@ -68,7 +68,7 @@ Public Class VoiceTests
                 Dim words As New List(Of Integer)
                 AddHandler f.Voice.Word, Sub(s, p, c, l) words.Add(l)
                 f.CheckBox1.Checked = True
-                Click(f.txtEditwindow, "MainTxtBox_KeyDown", New KeyEventArgs(Keys.Enter))
+                Click(f.txtEditwindow, "txtEditwindow_KeyDown", New KeyEventArgs(Keys.Enter))
                 Assert.Equal("", f.txtEditwindow.Text)
                 Assert.True(WaitFor(Function() words.Count = 2))
                 Assert.Equal({5, 5}, words)
