@@ -22,7 +22,7 @@ Partial Public Class frmMain
         Dim sText As String
         Dim sDateOccurance As String
         Dim iCount As Integer
-        Dim IsWeekend As Date
+        Dim DayAhead As Date
         Dim sTempDate As DateTime
 
         ' If the reminder file is missing, nothing is shown. Load creates the Tech Speech folder
@@ -56,16 +56,16 @@ Partial Public Class frmMain
                                 If frmOptions.CheckBox1.Checked = True Then
                                     ' The character's sound effects follow CheckBox1 again before
                                     ' every announcement.
-                                    Check.SoundEffectsOn = True
+                                    Character.SoundEffectsOn = True
                                 Else
-                                    Check.SoundEffectsOn = False
+                                    Character.SoundEffectsOn = False
                                 End If
                                 ' Microsoft Agent queues Play and Speak requests, so the date and
                                 ' text follow the animation in order.
-                                Check.Show()
-                                Check.Play("Congratulate")
-                                Check.Speak(sDateOccurance)
-                                Check.Speak(sText)
+                                Character.Show()
+                                Character.Play("Congratulate")
+                                Character.Speak(sDateOccurance)
+                                Character.Speak(sText)
                                 If frmOptions.CheckBox4.Checked = True Then
                                     frmReminder.Timer1.Enabled = False
                                     ' DoEvents keeps the window responsive during this wait, but
@@ -130,8 +130,8 @@ Partial Public Class frmMain
                     ' matches only "Reminder Today".
                     For iCount = 1 To 7
                         sTempDate = Date.Today
-                        IsWeekend = sTempDate.Date.AddDays(iCount)
-                        If IsDate(sDateOccurance) AndAlso CDate(sDateOccurance) = IsWeekend Then
+                        DayAhead = sTempDate.Date.AddDays(iCount)
+                        If IsDate(sDateOccurance) AndAlso CDate(sDateOccurance) = DayAhead Then
                             frmReminder.Label1.Text = sDateOccurance & " " & sText
                             frmReminder.Visible = True
                             frmReminder.Show()
@@ -139,14 +139,14 @@ Partial Public Class frmMain
                             If frmOptions.CheckBox5.Checked = True Then
                                 If frmOptions.Option1.Checked = True Then
                                     If frmOptions.CheckBox1.Checked = True Then
-                                        Check.SoundEffectsOn = True
+                                        Character.SoundEffectsOn = True
                                     Else
-                                        Check.SoundEffectsOn = False
+                                        Character.SoundEffectsOn = False
                                     End If
-                                    Check.Show()
-                                    Check.Play("Congratulate")
-                                    Check.Speak(sDateOccurance)
-                                    Check.Speak(sText)
+                                    Character.Show()
+                                    Character.Play("Congratulate")
+                                    Character.Speak(sDateOccurance)
+                                    Character.Speak(sText)
                                     System.Windows.Forms.Application.DoEvents()
 
                                     If frmOptions.CheckBox4.Checked = True Then
@@ -201,8 +201,8 @@ Partial Public Class frmMain
                     ' "Reminder Mouth" exactly, or no case matches.
                     For iCount = 1 To 30
                         sTempDate = Date.Today
-                        IsWeekend = sTempDate.Date.AddDays(iCount)
-                        If IsDate(sDateOccurance) AndAlso CDate(sDateOccurance) = IsWeekend Then
+                        DayAhead = sTempDate.Date.AddDays(iCount)
+                        If IsDate(sDateOccurance) AndAlso CDate(sDateOccurance) = DayAhead Then
                             frmReminder.Label1.Text = sDateOccurance & " " & sText
                             frmReminder.Visible = True
                             frmReminder.Show()
@@ -210,14 +210,14 @@ Partial Public Class frmMain
                             If frmOptions.CheckBox5.Checked = True Then
                                 If frmOptions.Option1.Checked = True Then
                                     If frmOptions.CheckBox1.Checked = True Then
-                                        Check.SoundEffectsOn = True
+                                        Character.SoundEffectsOn = True
                                     Else
-                                        Check.SoundEffectsOn = False
+                                        Character.SoundEffectsOn = False
                                     End If
-                                    Check.Show()
-                                    Check.Play("Congratulate")
-                                    Check.Speak(sDateOccurance)
-                                    Check.Speak(sText)
+                                    Character.Show()
+                                    Character.Play("Congratulate")
+                                    Character.Speak(sDateOccurance)
+                                    Character.Speak(sText)
                                     System.Windows.Forms.Application.DoEvents()
                                     If frmOptions.CheckBox4.Checked = True Then
                                         frmReminder.Timer1.Enabled = False
@@ -271,7 +271,7 @@ Partial Public Class frmMain
         FileClose(ifreefile)
     End Sub
 
-    Public Sub HandelErrors(ByVal ErrorFound As String, ByVal ErrorNumber As Integer)
+    Public Sub HandleErrors(ByVal ErrorFound As String, ByVal ErrorNumber As Integer)
         Dim ErrorDescription As String = Err.Description
         On Error Resume Next
         Dim ErrorLog As String
@@ -331,7 +331,7 @@ Partial Public Class frmMain
 
     Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         On Error Resume Next
-        Me.txtFullVeiw.Top = 26
+        Me.txtFullView.Top = 26
         ' Settings come from the VB registry area under the product name. A stored non-numeric
         ' value fails to convert, the error is skipped, and the designer size stays.
         Me.Height = GetSetting(My.Application.Info.ProductName, "StartUp", "Height", "392")
@@ -372,7 +372,7 @@ Partial Public Class frmMain
         AddHandler ToolStripButton9.Click, AddressOf HelpToolStripMenuItem1_Click
 
 
-        ' These run before Check and the frmOptions boxes are read below.
+        ' These run before Character and the frmOptions boxes are read below.
         LoadChar()
         LoadOptions()
         LoadCommands()
@@ -388,10 +388,10 @@ Partial Public Class frmMain
 
         ' The character position is read from the "Character" section, with defaults of 18 and
         ' -40.
-        Check.Top = GetSetting(My.Application.Info.ProductName, "Character", "Top", "18")
-        Check.Left = GetSetting(My.Application.Info.ProductName, "Character", "Left", "-40")
+        Character.Top = GetSetting(My.Application.Info.ProductName, "Character", "Top", "18")
+        Character.Left = GetSetting(My.Application.Info.ProductName, "Character", "Left", "-40")
         If frmOptions.Check1.Checked = True Then
-            Check.Show()
+            Character.Show()
         End If
 
         If frmOptions.CheckBox2.Checked = True Then

@@ -5,7 +5,7 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     Private Sub Agent1_Command(ByVal UserInput As Object, ByVal e As AxAgentObjects._AgentEvents_CommandEvent) Handles Agent1.Command
-        ' Any failure, such as an unset Check, moves on to the next statement instead of stopping
+        ' Any failure, such as an unset Character, moves on to the next statement instead of stopping
         ' the handler.
         On Error Resume Next
 
@@ -41,8 +41,8 @@ Partial Public Class frmMain
                 Dim CurrentTime As String
                 ' A 12-hour clock with padded minutes, so 14:05 is spoken as "It is now 2:05 PM".
                 CurrentTime = Format(TimeOfDay, "h:mm tt")
-                Check.Show()
-                Check.Speak("It is now " & CurrentTime)
+                Character.Show()
+                Character.Speak("It is now " & CurrentTime)
             Case "Date"
                 Dim s As String
 
@@ -61,19 +61,19 @@ Partial Public Class frmMain
                 ' The sound-effect setting is copied from the options on every request rather than
                 ' once at load.
                 If frmOptions.CheckBox1.Checked = True Then
-                    Check.SoundEffectsOn = True
+                    Character.SoundEffectsOn = True
                 Else
-                    Check.SoundEffectsOn = False
+                    Character.SoundEffectsOn = False
                 End If
                 ' Get  state flags
                 If frmOptions.Option1.Checked = True Then
 
                     ' The character is shown before it plays and speaks, so the animation is
                     ' visible.
-                    Check.Show()
-                    Check.Play("Read")
+                    Character.Show()
+                    Character.Play("Read")
 
-                    Check.Speak("Todays Date is " & System.DateTime.Now.DayOfWeek.ToString & " the " & System.DateTime.Now.Day.ToString & s)
+                    Character.Speak("Todays Date is " & System.DateTime.Now.DayOfWeek.ToString & " the " & System.DateTime.Now.Day.ToString & s)
                 Else
                     ' And on two Booleans is true only when speech is both paused and in progress.
                     ' Any other state starts a new Speak call, and in that one case only the
@@ -190,8 +190,8 @@ Partial Public Class frmMain
 
     Private Sub Agent1_IdleStart(ByVal sender As System.Object, ByVal e As AxAgentObjects._AgentEvents_IdleStartEvent) Handles Agent1.IdleStart
         ' Either option hides the character when it goes idle.
-        If frmOptions.CheckBox6.Checked = True Then Check.Hide()
-        If frmOptions.Check2.Checked = True Then Check.Hide()
+        If frmOptions.CheckBox6.Checked = True Then Character.Hide()
+        If frmOptions.Check2.Checked = True Then Character.Hide()
     End Sub
 
     Private Sub Voice_EndStream(ByVal StreamNumber As Integer, ByVal StreamPosition As Object) Handles Voice.EndStream
@@ -266,17 +266,17 @@ Partial Public Class frmMain
         ' Empty text returns only after the trial check has been passed.
         If txtEditwindow.Text = "" Then Exit Sub
         If frmOptions.CheckBox1.Checked = True Then
-            Check.SoundEffectsOn = True
+            Character.SoundEffectsOn = True
         Else
-            Check.SoundEffectsOn = False
+            Character.SoundEffectsOn = False
         End If
         ' Get  state flags
         If frmOptions.Option1.Checked = True Then
 
-            Check.Show()
-            Check.Play("Read")
+            Character.Show()
+            Character.Play("Read")
 
-            Check.Speak(txtEditwindow.Text)
+            Character.Speak(txtEditwindow.Text)
         Else
             If (m_bPaused And m_bSpeaking) = False Then
                 ' if not paused and not speaking begin speaking
@@ -299,11 +299,11 @@ Partial Public Class frmMain
             Case "Pause"
                 ' The character is stopped as well, so neither the character nor the voice keeps
                 ' talking.
-                Check.Stop()
+                Character.Stop()
                 Voice.Pause()
                 SetSpeakingState(m_bSpeaking, True)
             Case "Resume"
-                Check.Stop()
+                Character.Stop()
                 Voice.Resume()
                 SetSpeakingState(m_bSpeaking, False)
         End Select
@@ -313,7 +313,7 @@ Partial Public Class frmMain
         On Error Resume Next
         ' speaks NULL, purge before speak flag will stop 
         ' any current and pending speech
-        Check.Stop()
+        Character.Stop()
         Voice.Speak(vbNullString, SpeechVoiceSpeakFlags.SVSFPurgeBeforeSpeak)
         ' A paused voice stays paused after a purge. Without this Resume, the next Speak would not
         ' be heard.
@@ -472,7 +472,7 @@ Partial Public Class frmMain
     Private Sub PauseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PauseToolStripMenuItem.Click
         ' In character mode the Pause menu stops the character instead of pausing it.
         If frmOptions.Option1.Checked = True Then
-            Check.Stop()
+            Character.Stop()
         Else
             PauseBtn_Click(PauseBtn, New System.EventArgs)
         End If
@@ -491,18 +491,18 @@ Partial Public Class frmMain
             End If
         End If
         If frmOptions.CheckBox1.Checked = True Then
-            Check.SoundEffectsOn = True
+            Character.SoundEffectsOn = True
         Else
-            Check.SoundEffectsOn = False
+            Character.SoundEffectsOn = False
         End If
         ' Get  state flags
         If frmOptions.Option1.Checked = True Then
 
-            Check.Show()
-            Check.Play("Read")
+            Character.Show()
+            Character.Play("Read")
 
             ' The character path speaks without the empty-text check that SpeakBtn_Click performs.
-            Check.Speak(txtEditwindow.Text)
+            Character.Speak(txtEditwindow.Text)
         Else
             SpeakBtn_Click(SpeakBtn, New System.EventArgs)
         End If
@@ -510,7 +510,7 @@ Partial Public Class frmMain
 
     Private Sub StopToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StopToolStripMenuItem.Click
         If frmOptions.Option1.Checked = True Then
-            Check.Stop()
+            Character.Stop()
         Else
             StopBtn_Click(StopBtn, New System.EventArgs)
         End If
@@ -552,9 +552,9 @@ Partial Public Class frmMain
         If Ret <> 0 Then
             If frmOptions.Option1.Checked = True Then
 
-                Check.Show()
-                Check.Play("Read")
-                Check.Speak(My.Computer.Clipboard.GetText())
+                Character.Show()
+                Character.Play("Read")
+                Character.Speak(My.Computer.Clipboard.GetText())
             Else
                 If (m_bPaused And m_bSpeaking) = False Then
                     ' if not paused and not speaking begin speaking
@@ -572,7 +572,7 @@ Partial Public Class frmMain
         Ret = GetAsyncKeyState(Keys.F3)
         If Ret <> 0 Then
             If frmOptions.Option1.Checked = True Then
-                Check.Stop()
+                Character.Stop()
             Else
                 PauseBtn_Click(PauseBtn, New System.EventArgs)
             End If
@@ -580,7 +580,7 @@ Partial Public Class frmMain
         Ret = GetAsyncKeyState(Keys.F4)
         If Ret <> 0 Then
             If frmOptions.Option1.Checked = True Then
-                Check.Stop()
+                Character.Stop()
             Else
                 StopBtn_Click(StopBtn, New System.EventArgs)
             End If
@@ -605,6 +605,6 @@ Partial Public Class frmMain
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' Listening is re-requested on every tick so that spoken commands keep reaching
         ' Agent1_Command.
-        Check.Listen(True)
+        Character.Listen(True)
     End Sub
 End Class

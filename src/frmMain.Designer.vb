@@ -95,7 +95,7 @@ Partial Class frmMain
         Me.butPathtoProgram = New System.Windows.Forms.Button
         Me.TabPage3 = New System.Windows.Forms.TabPage
         Me.ListbWavefiles = New System.Windows.Forms.ListBox
-        Me.txtFullVeiw = New System.Windows.Forms.TextBox
+        Me.txtFullView = New System.Windows.Forms.TextBox
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.Timer2 = New System.Windows.Forms.Timer(Me.components)
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
@@ -930,17 +930,17 @@ Partial Class frmMain
         Me.ListbWavefiles.Size = New System.Drawing.Size(345, 225)
         Me.ListbWavefiles.TabIndex = 0
         '
-        'txtFullVeiw
+        'txtFullView
         '
-        Me.txtFullVeiw.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.txtFullView.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.txtFullVeiw.Location = New System.Drawing.Point(0, 26)
-        Me.txtFullVeiw.Multiline = True
-        Me.txtFullVeiw.Name = "txtFullVeiw"
-        Me.txtFullVeiw.Size = New System.Drawing.Size(700, 308)
-        Me.txtFullVeiw.TabIndex = 9
-        Me.txtFullVeiw.Visible = False
+        Me.txtFullView.Location = New System.Drawing.Point(0, 26)
+        Me.txtFullView.Multiline = True
+        Me.txtFullView.Name = "txtFullView"
+        Me.txtFullView.Size = New System.Drawing.Size(700, 308)
+        Me.txtFullView.TabIndex = 9
+        Me.txtFullView.Visible = False
         '
         'Timer1
         '
@@ -1087,7 +1087,7 @@ Partial Class frmMain
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(700, 356)
-        Me.Controls.Add(Me.txtFullVeiw)
+        Me.Controls.Add(Me.txtFullView)
         Me.Controls.Add(Me.SplitContainer1)
         Me.Controls.Add(Me.ToolStrip1)
         Me.Controls.Add(Me.StatusStrip1)

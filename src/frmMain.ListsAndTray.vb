@@ -72,7 +72,7 @@ Partial Public Class frmMain
         ' here breaks the toggle. Image 1 means listening and image 0 means not listening.
         If StatusStrip1.Items(0).Text = "Tech Speech is not Listening" Then
             'activate recognition
-            Check.Listen(True)
+            Character.Listen(True)
             StatusStrip1.Items(0).Image = ImageList1.Images(1)
             StatusStrip1.Items(0).Text = "Tech Speech is Listening"
             ' The timer runs only while listening is on.
@@ -80,7 +80,7 @@ Partial Public Class frmMain
           
         Else
             'De-activate recognition
-            Check.Listen(False)
+            Character.Listen(False)
 
             StatusStrip1.Items(0).Image = ImageList1.Images(0)
             StatusStrip1.Items(0).Text = "Tech Speech is not Listening"
@@ -365,7 +365,7 @@ ErrHandler:
     Private Sub Label1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label1.Click
         'Add Reminder
         listbSavedReminders.Items.Clear()
-        SaveRemainder()
+        SaveReminder()
         ' Resets the entry fields for the next reminder.
         DPSelectDate.Value = Date.Now
         txtRemindertosay.Text = ""
@@ -540,10 +540,10 @@ ErrHandler:
         Result = InStr(StartSearchAt, lbShortCuts.SelectedItem.ToString(), "-")
         ' Same split as the reminders list: "phrase - path" becomes the text after the first
         ' hyphen plus its space. The path may contain hyphens, but the phrase may not.
-        Dim Pname As Object = Microsoft.VisualBasic.Right(lbShortCuts.SelectedItem.ToString(), Len(lbShortCuts.SelectedItem.ToString()) - Result - 1)
+        Dim ProgramPath As Object = Microsoft.VisualBasic.Right(lbShortCuts.SelectedItem.ToString(), Len(lbShortCuts.SelectedItem.ToString()) - Result - 1)
         Dim PhraseToListenFor As Object = Microsoft.VisualBasic.Left(lbShortCuts.SelectedItem.ToString(), CInt(Result) - 1)
         txtWordtolistenfor.Text = CType(PhraseToListenFor, String)
-        txtPathtoProgram.Text = CType(Pname, String)
+        txtPathtoProgram.Text = CType(ProgramPath, String)
 
     End Sub
 

@@ -84,13 +84,13 @@ L0:
 
     Private Sub ToolStripStatusLabel2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripStatusLabel2.Click
 
-        If txtFullVeiw.Visible = False Then
-            txtFullVeiw.BringToFront()
-            txtFullVeiw.Text = txtEditwindow.Text
-            txtFullVeiw.Visible = True
+        If txtFullView.Visible = False Then
+            txtFullView.BringToFront()
+            txtFullView.Text = txtEditwindow.Text
+            txtFullView.Visible = True
         Else
-            txtEditwindow.Text = txtFullVeiw.Text
-            txtFullVeiw.Visible = False
+            txtEditwindow.Text = txtFullView.Text
+            txtFullView.Visible = False
         End If
     End Sub
     Private Sub LookUpWordToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LookUpWordToolStripMenuItem.Click

@@ -53,7 +53,7 @@ Partial Public Class frmMain
     ''' Appends the reminder for the chosen date to the reminders file, then reloads the list. Empty
     ''' text is refused with a message.
     ''' </summary>
-    Public Sub SaveRemainder()
+    Public Sub SaveReminder()
 
         On Error Resume Next
         If txtRemindertosay.Text = "" Then
@@ -145,17 +145,17 @@ OkNext:
             ' Option1 speaks through the Agent character and Option2 through the system voice.
             ' Each option is checked separately, so if both are set, both speak.
             If frmOptions.Option1.Checked = True Then
-                Check.Play("Congratulate")
+                Character.Play("Congratulate")
                 ' The \pau=n\ tags make the character pause for n milliseconds between words.
-                Check.Speak("You have " & n & "\pau=100\unread \pau=50\e-mail")
+                Character.Speak("You have " & n & "\pau=100\unread \pau=50\e-mail")
             End If
             If frmOptions.Option2.Checked = True Then Voice.Speak("You have " & n & "unread e-mail")
             Exit Sub
         End If
 
         If frmOptions.Option1.Checked = True Then
-            Check.Play("Sad")
-            Check.Speak("Sorry, You have no\pau=100\ new \pau=50\e-mail messages")
+            Character.Play("Sad")
+            Character.Speak("Sorry, You have no\pau=100\ new \pau=50\e-mail messages")
         End If
         If frmOptions.Option2.Checked = True Then Voice.Speak("Sorry, You have no new e-mail messages")
 
@@ -253,32 +253,32 @@ errHandle:
                 sCommand = Strings.Left(strFileOut, pos - 1)
                 ' Name, caption and voice text are the same string, so the spoken phrase is also
                 ' the command name that command handlers receive.
-                Check.Commands.Add(sCommand, sCommand, sCommand)
+                Character.Commands.Add(sCommand, sCommand, sCommand)
 OkNext:
             Loop
             FileClose(iFile)
         End If
 
         sCommand = "Note Pad"
-        Check.Commands.Add(sCommand, sCommand, sCommand)
+        Character.Commands.Add(sCommand, sCommand, sCommand)
         sCommand = "Internet"
-        Check.Commands.Add(sCommand, sCommand, sCommand)
-        Check.Commands.Add("Time", "Time", "Time")
-        Check.Commands.Add("Date", "Date", "Date")
-        Check.Commands.Add("Weather", "Weather", "Weather")
-        Check.Commands.Add("News", "News", "News")
-        Check.Commands.Add("Stock", "Stock", "Stock")
-        Check.Commands.Add("Law Book", "Law Book", "Law Book")
-        Check.Commands.Add("Write Email", "Write Email", "Write Email")
-        Check.Commands.Add("Reminder Today", "Reminder Today", "Reminder Today")
-        Check.Commands.Add("Reminder Week", "Reminder Week", "Reminder Week")
-        Check.Commands.Add("Reminder Mouth", "Reminder Mouth", "Reminder Mouth")
-        Check.Commands.Add("Read", "Read", "Read")
-        Check.Commands.Add("Pause", "Pause", "Pause")
-        Check.Commands.Add("Stop", "Stop", "Stop")
-        Check.Commands.Add("Computer Shut Down", "Computer Shut Down", "Computer Shut Down")
-        Check.Commands.Add("Computer Stand By", "Computer Stand By", "Computer Stand By")
-        Check.Commands.Add("Computer Windows Update", "Computer Windows Update", "Computer Windows Update")
+        Character.Commands.Add(sCommand, sCommand, sCommand)
+        Character.Commands.Add("Time", "Time", "Time")
+        Character.Commands.Add("Date", "Date", "Date")
+        Character.Commands.Add("Weather", "Weather", "Weather")
+        Character.Commands.Add("News", "News", "News")
+        Character.Commands.Add("Stock", "Stock", "Stock")
+        Character.Commands.Add("Law Book", "Law Book", "Law Book")
+        Character.Commands.Add("Write Email", "Write Email", "Write Email")
+        Character.Commands.Add("Reminder Today", "Reminder Today", "Reminder Today")
+        Character.Commands.Add("Reminder Week", "Reminder Week", "Reminder Week")
+        Character.Commands.Add("Reminder Mouth", "Reminder Mouth", "Reminder Mouth")
+        Character.Commands.Add("Read", "Read", "Read")
+        Character.Commands.Add("Pause", "Pause", "Pause")
+        Character.Commands.Add("Stop", "Stop", "Stop")
+        Character.Commands.Add("Computer Shut Down", "Computer Shut Down", "Computer Shut Down")
+        Character.Commands.Add("Computer Stand By", "Computer Stand By", "Computer Stand By")
+        Character.Commands.Add("Computer Windows Update", "Computer Windows Update", "Computer Windows Update")
 
     End Sub
 

@@ -55,11 +55,11 @@ Partial Public Class frmMain
 
         SaveSetting(My.Application.Info.ProductName, "StartUp", "UseSpeech", frmOptions.CheckBox5.Checked)
 
-        ' The position has to be read here, before the character named "Check" is unloaded further
+        ' The position has to be read here, before the character is unloaded further
         ' down.
-        SaveSetting(My.Application.Info.ProductName, "Character", "Top", CInt(Check.Top))
+        SaveSetting(My.Application.Info.ProductName, "Character", "Top", CInt(Character.Top))
 
-        SaveSetting(My.Application.Info.ProductName, "Character", "Left", CInt(Check.Left))
+        SaveSetting(My.Application.Info.ProductName, "Character", "Left", CInt(Character.Left))
 
 
         ' The use counter defaults to "1" when unset, so the first save stores 2. A stored 5
@@ -72,8 +72,8 @@ Partial Public Class frmMain
 
 
         Voice = Nothing
-        ' After this, Check no longer refers to a loaded character.
-        Agent1.Characters.Unload("Check")
+        ' After this, Character no longer refers to a loaded character.
+        Agent1.Characters.Unload("Character")
 
         ' The tray icon is hidden before it is disposed.
         NotifyITechSpeeh.Visible = False

@@ -11,7 +11,7 @@ Partial Public Class frmMain
     Public Sub CheckSpelling()
         On Error Resume Next
         Cursor.Current = Cursors.WaitCursor
-        Dim Array_Str As String
+        Dim EditorText As String
         Dim doc As Object
         Dim App As Object
 
@@ -32,16 +32,16 @@ Partial Public Class frmMain
 
         End Select
 
-        Array_Str = txtEditwindow.Text
+        EditorText = txtEditwindow.Text
         ' Writing Selection.Text puts the editor text into the new document so that CheckGrammar
         ' works on it.
         App.Selection.Text = (txtEditwindow.Text)
         doc.CheckGrammar()
 
-        ' If Word hands back a blank selection, the copy kept in Array_Str is restored so the
+        ' If Word hands back a blank selection, the copy kept in EditorText is restored so the
         ' editor is not emptied.
         If Trim(App.Selection.Text) = "" Then
-            txtEditwindow.Text = Array_Str
+            txtEditwindow.Text = EditorText
         Else
             txtEditwindow.Text = App.Selection.Text
         End If
@@ -59,10 +59,10 @@ Partial Public Class frmMain
 
     Public Sub SaveToWave()
         On Error GoTo Err_Handler
-        Dim Str As New SpFileStream
+        Dim WaveStream As New SpFileStream
 
         'Set the file format
-        Str.Format.Type = SpeechLib.SpeechAudioFormatType.SAFT22kHz16BitMono
+        WaveStream.Format.Type = SpeechLib.SpeechAudioFormatType.SAFT22kHz16BitMono
         On Error GoTo Err_Handler
         ComDlgSave.OverwritePrompt = True
         ComDlgSave.CheckPathExists = True
@@ -78,15 +78,15 @@ Partial Public Class frmMain
         ' chosen.
         If ComDlgSave.FileName = "" Then Exit Sub ' Canceled by user.
 
-        Str.Open(ComDlgSave.FileName, SpeechStreamFileMode.SSFMCreateForWrite)
+        WaveStream.Open(ComDlgSave.FileName, SpeechStreamFileMode.SSFMCreateForWrite)
 
         ' set the stream to receive speech values
-        Voice.AudioOutputStream = Str
+        Voice.AudioOutputStream = WaveStream
         Voice.Speak(txtEditwindow.Text)
         ' Speak with default flags returns only after speaking finishes, so the stream holds all
         ' of the audio before it is closed.
-        Str.Close()
-        Str = Nothing
+        WaveStream.Close()
+        WaveStream = Nothing
         ' make sure each time you're outputting speech values to the stream to do this
         Voice.AudioOutputStream = Nothing
         LoadWaveFiles()
@@ -107,16 +107,16 @@ Err_Handler:
 
     Public Sub LoadChar()
         On Error Resume Next
-        Dim default_Renamed, n2, FileName, x
+        Dim CharacterName, iNameFound, FileName, x
 
-        n2 = 0
-        default_Renamed = GetSetting(My.Application.Info.ProductName, "Character", "Name", My.Application.Info.DirectoryPath & "\Characters\Robby the Robot\Robby.acs")
+        iNameFound = 0
+        CharacterName = GetSetting(My.Application.Info.ProductName, "Character", "Name", My.Application.Info.DirectoryPath & "\Characters\Robby the Robot\Robby.acs")
         ' When the stored setting still equals the default full path, that .acs file is loaded
         ' directly. Any other value is treated as a character name to look up in dirpaths.txt.
-        If default_Renamed = (My.Application.Info.DirectoryPath & "\Characters\Robby the Robot\Robby.acs") Then
-            Agent1.Characters.Load("Check", default_Renamed)
-            Check = Agent1.Characters.Item("Check")
-            Check.Hide()
+        If CharacterName = (My.Application.Info.DirectoryPath & "\Characters\Robby the Robot\Robby.acs") Then
+            Agent1.Characters.Load("Character", CharacterName)
+            Character = Agent1.Characters.Item("Character")
+            Character.Hide()
         Else
             FileName = My.Application.Info.DirectoryPath & "\dirpaths.txt"
             x = Dir(FileName)
@@ -127,28 +127,28 @@ Err_Handler:
             End If
             FileOpen(1, FileName, OpenMode.Input)
             While Not EOF(1) ' Begin loading the text file.
-                Dim n1
-                n1 = LineInput(1)    ' Read data into a variable
-                If n1 = "" Then
-                ElseIf n2 = 1 Then
-                    n1 = Replace(n1, "FileName:", "")
+                Dim sLine
+                sLine = LineInput(1)    ' Read data into a variable
+                If sLine = "" Then
+                ElseIf iNameFound = 1 Then
+                    sLine = Replace(sLine, "FileName:", "")
                     ' dirpaths.txt lists each character under a line holding its name. The first
                     ' non-empty line after that name line is taken as the "FileName:" entry, and
                     ' its path is relative to Characters\<name>\.
-                    Agent1.Characters.Load("Check", My.Application.Info.DirectoryPath & "\Characters\" & default_Renamed & "\" & n1)
-                    Check = Agent1.Characters.Item("Check")
+                    Agent1.Characters.Load("Character", My.Application.Info.DirectoryPath & "\Characters\" & CharacterName & "\" & sLine)
+                    Character = Agent1.Characters.Item("Character")
                     If frmOptions.CheckBox1.Checked = True Then
-                        Check.SoundEffectsOn = True
+                        Character.SoundEffectsOn = True
                     Else
-                        Check.SoundEffectsOn = False
+                        Character.SoundEffectsOn = False
                     End If
-                    Check.Hide()
+                    Character.Hide()
                     Exit While
                 Else
-                    x = InStr(1, n1, default_Renamed)
+                    x = InStr(1, sLine, CharacterName)
 
                     If x > 0 Then
-                        n2 = n2 + 1
+                        iNameFound = iNameFound + 1
                     End If
                 End If
             End While
@@ -164,10 +164,10 @@ Err_Handler:
 
         Voice = New SpVoice
 
-        Dim default_Renamed As String
+        Dim CharacterName As String
         Dim UseSAPISettings As Boolean, x As Object, x2 As Object, opt As SpeechLib.ISpeechObjectToken
         Dim j
-        Dim FM As String
+        Dim FileName As String
         ' Items are appended without clearing, so each call adds the voices again.
         For Each opt In Voice.GetVoices
             frmOptions.VoiceCB.Items.Add(opt.GetDescription())
@@ -237,50 +237,50 @@ Err_Handler:
             frmOptions.Check1.Checked = False
         End If
 
-        FM = My.Application.Info.DirectoryPath & "\dirpaths.txt"
-        x = Dir(FM)
+        FileName = My.Application.Info.DirectoryPath & "\dirpaths.txt"
+        x = Dir(FileName)
         If Len(x) > 0 Then
         Else
-            x2 = MsgBox(FM & "Was not found you need this file to change Characters.", vbCritical, title:="File Not Found")
+            x2 = MsgBox(FileName & "Was not found you need this file to change Characters.", vbCritical, title:="File Not Found")
             Exit Sub
         End If
-        FileOpen(1, FM, OpenMode.Input)
+        FileOpen(1, FileName, OpenMode.Input)
         While Not EOF(1) ' Begin loading the text file.
-            Dim b
-            b = LineInput(1)    ' Read data into a variable
-            If b = "" Then
+            Dim sLine
+            sLine = LineInput(1)    ' Read data into a variable
+            If sLine = "" Then
             Else
                 ' Only lines containing "]" are treated as section headers. The brackets are
                 ' stripped to give the character names listed in Combo1.
-                x = InStr(1, b, "]")
+                x = InStr(1, sLine, "]")
                 If x > 0 Then
-                    b = Replace(b, "[", "")
-                    b = Replace(b, "]", "")
-                    frmOptions.Combo1.Items.Add(b)
+                    sLine = Replace(sLine, "[", "")
+                    sLine = Replace(sLine, "]", "")
+                    frmOptions.Combo1.Items.Add(sLine)
                 End If
             End If
         End While
         ' close file after loading all the items
         FileClose(1)
         j = 0
-        FM = My.Application.Info.DirectoryPath & "\dirpaths.txt"
-        x = Dir(FM)
+        FileName = My.Application.Info.DirectoryPath & "\dirpaths.txt"
+        x = Dir(FileName)
         If Len(x) > 0 Then
         Else
-            x2 = MsgBox(FM & "Was not found you need this file to change Characters.", vbCritical, title:="File Not Found")
+            x2 = MsgBox(FileName & "Was not found you need this file to change Characters.", vbCritical, title:="File Not Found")
             Exit Sub
         End If
-        default_Renamed = GetSetting(My.Application.Info.ProductName, "Character", "Name", My.Application.Info.DirectoryPath & "\Characters\Robby the Robot\Robby.acs")
-        frmOptions.Combo1.Text = default_Renamed
+        CharacterName = GetSetting(My.Application.Info.ProductName, "Character", "Name", My.Application.Info.DirectoryPath & "\Characters\Robby the Robot\Robby.acs")
+        frmOptions.Combo1.Text = CharacterName
         ' File number 1 is reused here, so the FileClose before this reopen is required.
-        FileOpen(1, FM, OpenMode.Input)
+        FileOpen(1, FileName, OpenMode.Input)
         While Not EOF(1) ' Begin loading the text file.
-            Dim v
-            v = LineInput(1)    ' Read data into a variable
-            If v = "" Then
+            Dim sLine
+            sLine = LineInput(1)    ' Read data into a variable
+            If sLine = "" Then
             ElseIf j = 2 Then
-                v = Replace(v, "Picture:", "")
-                frmOptions.PictureBox1.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Characters\" & default_Renamed & "\" & v)
+                sLine = Replace(sLine, "Picture:", "")
+                frmOptions.PictureBox1.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Characters\" & CharacterName & "\" & sLine)
                 ' This early exit skips the FileClose at the end, so file number 1 must be closed
                 ' here. Otherwise it stays open and the next FileOpen(1, ...) fails.
                 FileClose(1)
@@ -288,7 +288,7 @@ Err_Handler:
             ElseIf j = 1 Then
                 j = j + 1
             Else
-                x = InStr(1, v, default_Renamed)
+                x = InStr(1, sLine, CharacterName)
                 If x > 0 Then
                     j = j + 1
                 End If
@@ -299,14 +299,14 @@ Err_Handler:
     End Sub
 
 
-    Private Sub AddFmts(ByRef name_Renamed As String, ByVal fmt As SpeechLib.SpeechAudioFormatType)
+    Private Sub AddFmts(ByRef name As String, ByVal fmt As SpeechLib.SpeechAudioFormatType)
         On Error Resume Next
         Dim x As String
         ' Count is the next free index, so the name is appended at the end and its format value is
         ' stored as item data at that same index. For example, with 3 items the name goes to index
         ' 3.
         x = frmOptions.FormatCB.Items.Count
-        frmOptions.FormatCB.Items.Insert(x, name_Renamed)
+        frmOptions.FormatCB.Items.Insert(x, name)
         SetItemData(frmOptions.FormatCB, x, fmt)
     End Sub
 

@@ -21,7 +21,7 @@ Partial Public Class frmMain
     Private m_bSpeaking As Boolean
     Private m_bPaused As Boolean
     Private REadTxt As String
-    Public Check As AgentObjects.IAgentCtlCharacterEx
+    Public Character As AgentObjects.IAgentCtlCharacterEx
     ''' <summary>
     ''' Dim at class level declares a Private field.
     ''' </summary>
@@ -129,7 +129,7 @@ Partial Public Class frmMain
     Friend WithEvents SoundControlToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SpeechControlToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents txtFullVeiw As System.Windows.Forms.TextBox
+    Friend WithEvents txtFullView As System.Windows.Forms.TextBox
     Friend WithEvents Process1 As System.Diagnostics.Process
     Friend WithEvents LookUpWordToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip

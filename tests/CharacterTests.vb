@@ -14,9 +14,9 @@ Public Class CharacterTests
                 Assert.NotNull(Options.PictureBox1.Image)
                 Assert.Equal("Robby the Robot", GetSetting(Product, "Character", "Name"))
                 Dim f As frmMain = Start(fresh:=False)
-                Assert.NotNull(f.Check)
+                Assert.NotNull(f.Character)
                 Assert.Equal("Robby the Robot", Options.Combo1.Text)
-                f.Check.Show()
+                f.Character.Show()
                 Assert.StartsWith("Robby", Says())
             End Sub)
     End Sub
@@ -57,7 +57,7 @@ Public Class CharacterTests
                 Listen(f)
                 Assert.Equal("Tech Speech is not Listening", f.ToolStripStatusLabel1.Text)
                 Assert.False(f.Timer1.Enabled)
-                f.Check.Hide()
+                f.Character.Hide()
                 AxAgent.Hear("Time")
                 Pump(0.5)
                 Assert.Equal("", Says())
@@ -69,7 +69,7 @@ Public Class CharacterTests
         Run(Sub()
                 Dim f As frmMain = Start()
                 Listen(f)
-                f.Check.Listen(False)
+                f.Character.Listen(False)
                 Pump(6.5)
                 AxAgent.Hear("Date")
                 Assert.True(WaitFor(Function() Says().StartsWith("Robby: Todays Date")))
@@ -154,11 +154,11 @@ Public Class CharacterTests
     Public Sub IdleCharacterHidesOnlyWithAHideOption()
         Run(Sub()
                 Dim f As frmMain = Start()
-                f.Check.Show()
+                f.Character.Show()
                 Pump(4)
                 Assert.NotEqual("", Says())
                 Options.Check2.Checked = True
-                f.Check.Speak("Going idle")
+                f.Character.Speak("Going idle")
                 Assert.True(WaitFor(Function() Says() = ""))
             End Sub)
     End Sub
@@ -167,13 +167,13 @@ Public Class CharacterTests
     Public Sub CharacterPositionIsSavedOnExitAndRestoredAtStart()
         Run(Sub()
                 Dim f As frmMain = Start()
-                f.Check.Top = 120
-                f.Check.Left = 240
+                f.Character.Top = 120
+                f.Character.Left = 240
                 f.SaveSettings()
                 Assert.Equal("2", GetSetting(Product, "StartUp", "Default"))
                 f = Start(fresh:=False)
-                Assert.Equal(CShort(120), f.Check.Top)
-                Assert.Equal(CShort(240), f.Check.Left)
+                Assert.Equal(CShort(120), f.Character.Top)
+                Assert.Equal(CShort(240), f.Character.Left)
             End Sub)
     End Sub
 End Class

@@ -71,11 +71,11 @@ Public Class EditorTests
                 Dim f As frmMain = Start()
                 f.txtEditwindow.Text = "short"
                 f.ToolStripStatusLabel2.PerformClick()
-                Assert.True(f.txtFullVeiw.Visible)
-                Assert.Equal("short", f.txtFullVeiw.Text)
-                f.txtFullVeiw.Text = "longer"
+                Assert.True(f.txtFullView.Visible)
+                Assert.Equal("short", f.txtFullView.Text)
+                f.txtFullView.Text = "longer"
                 f.ToolStripStatusLabel2.PerformClick()
-                Assert.False(f.txtFullVeiw.Visible)
+                Assert.False(f.txtFullView.Visible)
                 Assert.Equal("longer", f.txtEditwindow.Text)
             End Sub)
     End Sub

@@ -14,8 +14,8 @@ Public Class StartTests
                 Assert.Equal({"Editor - /usr/bin/true"}, f.lbShortCuts.Items.Cast(Of String)())
                 Assert.True(Options.Option1.Checked)
                 Assert.Contains("Robby the Robot", Options.Combo1.Items.Cast(Of String)())
-                Assert.NotNull(f.Check)
-                Assert.Equal(CShort(18), f.Check.Top)
+                Assert.NotNull(f.Character)
+                Assert.Equal(CShort(18), f.Character.Top)
             End Sub)
     End Sub
 End Class

@@ -88,7 +88,7 @@ Public Module Ui
         Tech_Speech.My.MyProject.Forms.frmHelp = Nothing
         Tech_Speech.My.MyProject.Forms.frmActivation = Nothing
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            If f.Name = "Check" Then f.Dispose()
+            If f.Name = "Character" Then f.Dispose()
         Next
         If fresh Then
             Try
@@ -105,7 +105,7 @@ Public Module Ui
 
     ''' <summary>What the character's window shows: its name and what it is saying.</summary>
     Public Function Says() As String
-        Dim w As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Name = "Check" AndAlso x.Visible)
+        Dim w As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Name = "Character" AndAlso x.Visible)
         Return If(w Is Nothing, "", w.Controls(0).Text)
     End Function
 

@@ -65,7 +65,7 @@ Public Class WindowTests
                 Try
                     Throw New IOException("Disk full")
                 Catch ex As IOException
-                    said = Answering(Sub() f.HandelErrors("SaveToText", 61), {"OK", "No"})
+                    said = Answering(Sub() f.HandleErrors("SaveToText", 61), {"OK", "No"})
                 End Try
                 Assert.Contains("Error Description: Disk full", said(0))
                 Assert.Contains("Error Description: Disk full", File.ReadAllText(log))
