@@ -15,7 +15,6 @@ Partial Public Class frmMain
         ' over without stopping the loop, and FileClose below is still reached.
         On Error Resume Next
         Dim sReminderFile As String
-        Dim bFileExists As Boolean
         Dim ifreefile As Integer
         Dim istartpos As Integer
         Dim sLine As String
@@ -23,13 +22,11 @@ Partial Public Class frmMain
         Dim sDateOccurance As String
         Dim iCount As Integer
         Dim DayAhead As Date
-        Dim sTempDate As DateTime
 
         ' If the reminder file is missing, nothing is shown. Load creates the Tech Speech folder
         ' only after this check, so on a first run the check finds no file.
         sReminderFile = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Tech Speech\reminders.txt"
-        bFileExists = My.Computer.FileSystem.FileExists(sReminderFile)
-        If bFileExists = False Then Exit Sub
+        If My.Computer.FileSystem.FileExists(sReminderFile) = False Then Exit Sub
         ifreefile = FreeFile()
         FileOpen(ifreefile, sReminderFile, OpenMode.Input)
         Do While Not EOF(ifreefile)
@@ -129,8 +126,7 @@ Partial Public Class frmMain
                     ' The range covers the next 7 days and excludes today. A reminder for today
                     ' matches only "Reminder Today".
                     For iCount = 1 To 7
-                        sTempDate = Date.Today
-                        DayAhead = sTempDate.Date.AddDays(iCount)
+                        DayAhead = Date.Today.AddDays(iCount)
                         If IsDate(sDateOccurance) AndAlso CDate(sDateOccurance) = DayAhead Then
                             frmReminder.Label1.Text = sDateOccurance & " " & sText
                             frmReminder.Visible = True
@@ -200,8 +196,7 @@ Partial Public Class frmMain
                     ' The range covers days 1 to 30 after today. The Task string must be spelled
                     ' "Reminder Mouth" exactly, or no case matches.
                     For iCount = 1 To 30
-                        sTempDate = Date.Today
-                        DayAhead = sTempDate.Date.AddDays(iCount)
+                        DayAhead = Date.Today.AddDays(iCount)
                         If IsDate(sDateOccurance) AndAlso CDate(sDateOccurance) = DayAhead Then
                             frmReminder.Label1.Text = sDateOccurance & " " & sText
                             frmReminder.Visible = True
@@ -276,24 +271,20 @@ Partial Public Class frmMain
         On Error Resume Next
         Dim ErrorLog As String
         Dim Findings As String
-        Dim TheErrorNumber As Integer
-        Dim TheErrorLocation As String
         Dim iFreeFile As Integer
         Dim sLine As String
         Dim sAllLines As String = ""
-        TheErrorLocation = ErrorFound
-        TheErrorNumber = ErrorNumber
         ' The log is appended next to the executable. Each entry is a timestamp, the location, the
         ' number, the description and a blank line.
         ErrorLog = My.Application.Info.DirectoryPath & "\errorlog.log"
         ' The description is the caller's error, kept before On Error cleared Err. The caller
         ' supplies only the location and number.
-        Findings = MsgBox("Tech Speech generated an error!" & vbCrLf & vbCrLf & "Error Found In: " & TheErrorLocation & vbCrLf & "Error Number: " & TheErrorNumber & vbCrLf & "Error Description: " & ErrorDescription, vbInformation, "Error Information")
+        MsgBox("Tech Speech generated an error!" & vbCrLf & vbCrLf & "Error Found In: " & ErrorFound & vbCrLf & "Error Number: " & ErrorNumber & vbCrLf & "Error Description: " & ErrorDescription, vbInformation, "Error Information")
         iFreeFile = FreeFile()
         FileOpen(iFreeFile, ErrorLog, OpenMode.Append)
         PrintLine(iFreeFile, Date.Now)
-        PrintLine(iFreeFile, "Error Found In: " & TheErrorLocation)
-        PrintLine(iFreeFile, "Error Number: " & TheErrorNumber)
+        PrintLine(iFreeFile, "Error Found In: " & ErrorFound)
+        PrintLine(iFreeFile, "Error Number: " & ErrorNumber)
         PrintLine(iFreeFile, "Error Description: " & ErrorDescription)
         PrintLine(iFreeFile, "")
         FileClose(iFreeFile)
@@ -400,9 +391,7 @@ Partial Public Class frmMain
             ' every reminder for today has been dismissed or timed out.
             CheckReminders("Reminder Today")
         End If
-        Dim FolderExists As Boolean
-        FolderExists = My.Computer.FileSystem.DirectoryExists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Tech Speech")
-        If FolderExists = False Then
+        If My.Computer.FileSystem.DirectoryExists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Tech Speech") = False Then
             My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Tech Speech")
             My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Tech Speech\Wave Files")
         End If

@@ -9,7 +9,7 @@ Partial Public Class frmMain
         ' the handler.
         On Error Resume Next
 
-        Dim msg As String = CStr(e.userInput.name)
+        Dim msg As String = e.userInput.name
 
         ' An empty name means the input did not match a named command.
         If msg = "" Then Exit Sub
@@ -20,29 +20,19 @@ Partial Public Class frmMain
 
         Select Case msg
             Case "Note Pad"
-                Dim sysDir As String
-                Dim Success As String 'completion flag
-                sysDir = Environment.SystemDirectory
-                Success = Shell(sysDir & "\notepad.exe", vbNormalFocus)
+                Shell(Environment.SystemDirectory & "\notepad.exe", vbNormalFocus)
             Case "Internet"
                 ' When no network is available, these web commands do nothing and give no spoken
                 ' reply.
                 If My.Computer.Network.IsAvailable = True Then
-                    Dim ReturnVal As String
-                    Dim url As String
-                    Dim Find As String
                     ' The URL handler opens the address with the default program, and vbHide hides
                     ' only the rundll32 window.
-                    Find = "rundll32.exe url.dll,FileProtocolHandler "
-                    url = Find & "http://www.yahoo.com"
-                    ReturnVal = Shell(url, vbHide)
+                    Shell("rundll32.exe url.dll,FileProtocolHandler http://www.yahoo.com", vbHide)
                 End If
             Case "Time"
-                Dim CurrentTime As String
-                ' A 12-hour clock with padded minutes, so 14:05 is spoken as "It is now 2:05 PM".
-                CurrentTime = Format(TimeOfDay, "h:mm tt")
                 Character.Show()
-                Character.Speak("It is now " & CurrentTime)
+                ' A 12-hour clock with padded minutes, so 14:05 is spoken as "It is now 2:05 PM".
+                Character.Speak("It is now " & Format(TimeOfDay, "h:mm tt"))
             Case "Date"
                 Dim s As String
 
@@ -92,40 +82,20 @@ Partial Public Class frmMain
                 End If
             Case "Weather"
                 If My.Computer.Network.IsAvailable = True Then
-                    Dim ReturnVal As String
-                    Dim url As String
-                    Dim Find As String
-                    Find = "rundll32.exe url.dll,FileProtocolHandler "
-                    url = Find & "http://www.weather.com/outlook/recreation/golf/local/46226"
-                    ReturnVal = Shell(url, vbHide)
+                    Shell("rundll32.exe url.dll,FileProtocolHandler http://www.weather.com/outlook/recreation/golf/local/46226", vbHide)
                 End If
             Case "Stock"
                 If My.Computer.Network.IsAvailable = True Then
-                    Dim ReturnVal As String
-                    Dim url As String
-                    Dim Find As String
-                    Find = "rundll32.exe url.dll,FileProtocolHandler "
-                    url = Find & "http://www.nasdaq.com/"
-                    ReturnVal = Shell(url, vbHide)
+                    Shell("rundll32.exe url.dll,FileProtocolHandler http://www.nasdaq.com/", vbHide)
                 End If
             Case "Law Book"
                 If My.Computer.Network.IsAvailable = True Then
-                    Dim ReturnVal As String
-                    Dim url As String
-                    Dim Find As String
-                    Find = "rundll32.exe url.dll,FileProtocolHandler "
-                    url = Find & "http://www.law.cornell.edu/uscode/"
-                    ReturnVal = Shell(url, vbHide)
+                    Shell("rundll32.exe url.dll,FileProtocolHandler http://www.law.cornell.edu/uscode/", vbHide)
                 End If
             Case "Check Email"
                 CheckEmail()
             Case "Write Email"
-                Dim ReturnVal As String
-                Dim url As String
-                Dim Find As String
-                Find = "rundll32.exe url.dll,FileProtocolHandler "
-                url = Find & "mailto:"
-                ReturnVal = Shell(url, vbHide)
+                Shell("rundll32.exe url.dll,FileProtocolHandler mailto:", vbHide)
             Case "Reminder Today"
                 CheckReminders("Reminder Today")
             Case "Reminder Week"
@@ -146,13 +116,9 @@ Partial Public Class frmMain
             Case "Computer Stand By"
                 Shell("RunDll32.exe powrprof.dll, SetSuspendState", vbMinimizedFocus)
             Case "Computer Windows Update"
-                Dim Path As String
-
                 Shell("RunDll32.exe shell32.dll,Control_RunDLL wuaucpl.cpl,,1", vbMinimizedFocus)
                 Shell("RunDll32.exe shell32.dll,Control_RunDLL sysdm.cpl,,5", vbMinimizedFocus)
-                Path = Environment.GetEnvironmentVariable("SystemRoot")
-                Path = Path & "\system32\control.exe /name Microsoft.Update"
-                Shell(Path, vbMinimizedFocus)
+                Shell(Environment.GetEnvironmentVariable("SystemRoot") & "\system32\control.exe /name Microsoft.Update", vbMinimizedFocus)
 
             Case Else
                 Dim vFirstField As String

@@ -20,30 +20,26 @@ Partial Public Class frmMain
         'List box is used to select one of the saved reminders and then it is used to be able to delete it
         On Error Resume Next
         Dim fFileName As String
-        Dim FileChk As Boolean
 
         fFileName = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Tech Speech\reminders.txt"
-        FileChk = My.Computer.FileSystem.FileExists(fFileName)
-        If FileChk Then
+        If My.Computer.FileSystem.FileExists(fFileName) Then
             'File is found
         Else
             Exit Sub ' End this search.
         End If
 
-        Dim StartSearchAt As Integer 'String of the search
         Dim Result As Integer 'Result to hold search position if found
 
-        StartSearchAt = 1
-        Result = InStr(StartSearchAt, listbSavedReminders.SelectedItem.ToString(), "-")
+        Result = InStr(1, listbSavedReminders.SelectedItem.ToString(), "-")
         ' The item reads "date - text", and the split is at the first "-". For "01/02/2024 - Call
         ' Bob" Result is 12, so Right keeps the last 21 - 12 - 1 = 8 characters, "Call Bob".
-        Dim txt As Object = Microsoft.VisualBasic.Right(listbSavedReminders.SelectedItem.ToString(), Len(listbSavedReminders.SelectedItem.ToString()) - Result - 1)
+        Dim txt As String = Microsoft.VisualBasic.Right(listbSavedReminders.SelectedItem.ToString(), Len(listbSavedReminders.SelectedItem.ToString()) - Result - 1)
         ' Left keeps the 11 characters before the hyphen, trailing space included, which CDate
         ' accepts. A date shown with hyphens would split inside the date, so the date part must
         ' not contain "-".
-        Dim Date1 As Object = Microsoft.VisualBasic.Left(listbSavedReminders.SelectedItem.ToString(), CInt(Result) - 1)
+        Dim Date1 As Object = Microsoft.VisualBasic.Left(listbSavedReminders.SelectedItem.ToString(), Result - 1)
         DPSelectDate.Value = CDate(Date1)
-        txtRemindertosay.Text = CType(txt, String)
+        txtRemindertosay.Text = txt
     End Sub
 
     Private Sub listbSavedReminders_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles listbSavedReminders.MouseDown
@@ -150,7 +146,6 @@ Partial Public Class frmMain
             End If
         End If
 
-        Dim updateList As String = ""
         If Not My.Computer.Network.IsAvailable Then
             MsgBox("You must first connect to the internet.", MsgBoxStyle.Information, "Conection not found.")
         ElseIf My.Application.IsNetworkDeployed Then
@@ -205,8 +200,6 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub butPathtoProgram_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butPathtoProgram.Click
-        Dim Dummy As Object
-
         'Add Dialoge Properties
         ComDlgOpen.Title = "Select File To Run are Open"
         ComDlgOpen.Filter = "Exe Files (*.exe)|*.exe"
@@ -215,8 +208,8 @@ Partial Public Class frmMain
         ' Cleared first, so an empty name after the dialog means it was cancelled.
         ComDlgOpen.FileName = "" 'dummy file name
 
-        'Show Dialog Return value is cancel
-        Dummy = ComDlgOpen.ShowDialog
+        'Show Dialog
+        ComDlgOpen.ShowDialog()
 
         If ComDlgOpen.FileName = "" Then
             'Canceled so exit
@@ -308,7 +301,7 @@ Partial Public Class frmMain
         ' Moves the insert position past the phrase and the space added after it. For example
         ' "open mail" (9 chars) moves it by 10. Because it is a Short, going past 32767 makes
         ' CShort throw.
-        m_cChars = CShort((m_cChars + 1 + Len(RetStr)))
+        m_cChars = CShort(m_cChars + 1 + Len(RetStr))
 
     End Sub
 
@@ -432,7 +425,7 @@ ErrHandler:
                 NewFT = Replace(listbSavedReminders.Items(i), " - ", "]")
                 PrintLine(FN, NewFT)
             Next
-            FileClose({FN})
+            FileClose(FN)
             ' Reloads from the file just written so the list shows what is actually stored.
             LoadReminder()
         End If
@@ -445,7 +438,7 @@ ErrHandler:
                 NewFT = Replace(lbShortCuts.Items(i), " - ", "]")
                 PrintLine(FN, NewFT)
             Next
-            FileClose({FN})
+            FileClose(FN)
             LoadShortCut()
         End If
         
@@ -482,7 +475,7 @@ ErrHandler:
                 PrintLine(FN, NewFT)
             End If
         Next
-        FileClose({FN})
+        FileClose(FN)
         LoadReminder()
 
 
@@ -514,7 +507,7 @@ ErrHandler:
                 PrintLine(FN, NewFT)
             End If
         Next
-        FileClose({FN})
+        FileClose(FN)
         LoadReminder()
     End Sub
 
@@ -522,28 +515,24 @@ ErrHandler:
     Private Sub lbShortCuts_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbShortCuts.Click
         On Error Resume Next
         Dim fFileName As String
-        Dim FileChk As Boolean
 
 
         fFileName = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Tech Speech\short cuts.txt"
-        FileChk = My.Computer.FileSystem.FileExists(fFileName)
-        If FileChk Then
+        If My.Computer.FileSystem.FileExists(fFileName) Then
             'File is found
         Else
             Exit Sub ' End this search.
         End If
 
-        Dim StartSearchAt As Integer 'String of the search
         Dim Result As Integer 'Result to hold search position if found
 
-        StartSearchAt = 1
-        Result = InStr(StartSearchAt, lbShortCuts.SelectedItem.ToString(), "-")
+        Result = InStr(1, lbShortCuts.SelectedItem.ToString(), "-")
         ' Same split as the reminders list: "phrase - path" becomes the text after the first
         ' hyphen plus its space. The path may contain hyphens, but the phrase may not.
-        Dim ProgramPath As Object = Microsoft.VisualBasic.Right(lbShortCuts.SelectedItem.ToString(), Len(lbShortCuts.SelectedItem.ToString()) - Result - 1)
-        Dim PhraseToListenFor As Object = Microsoft.VisualBasic.Left(lbShortCuts.SelectedItem.ToString(), CInt(Result) - 1)
-        txtWordtolistenfor.Text = CType(PhraseToListenFor, String)
-        txtPathtoProgram.Text = CType(ProgramPath, String)
+        Dim ProgramPath As String = Microsoft.VisualBasic.Right(lbShortCuts.SelectedItem.ToString(), Len(lbShortCuts.SelectedItem.ToString()) - Result - 1)
+        Dim PhraseToListenFor As String = Microsoft.VisualBasic.Left(lbShortCuts.SelectedItem.ToString(), Result - 1)
+        txtWordtolistenfor.Text = PhraseToListenFor
+        txtPathtoProgram.Text = ProgramPath
 
     End Sub
 

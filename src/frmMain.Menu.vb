@@ -57,13 +57,7 @@ Partial Public Class frmMain
             Call Shell("RunDll32.exe shell32.dll,Control_RunDLL """ & FileName & """", AppWinStyle.MinimizedFocus)
         Else
             'Next, let's try the XP location of the control panel at "C:\Windows\system32\control.exe /name Microsoft.TextToSpeech"
-            Dim sFile As String
-
-            'get Windows folder
-            sFile = Environment.GetEnvironmentVariable("SystemRoot")
-            sFile = sFile + "\system32\control.exe /name Microsoft.TextToSpeech"
-
-            Call Shell(sFile, AppWinStyle.MinimizedFocus)
+            Call Shell(Environment.GetEnvironmentVariable("SystemRoot") + "\system32\control.exe /name Microsoft.TextToSpeech", AppWinStyle.MinimizedFocus)
         End If
 L0:
 
@@ -95,7 +89,6 @@ L0:
     End Sub
     Private Sub LookUpWordToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LookUpWordToolStripMenuItem.Click
 
-        Dim X As Integer
         Dim ClipText As String
 
         If My.Computer.Network.IsAvailable = False Then
@@ -106,8 +99,7 @@ L0:
                 MsgBox("No Word to look up.", MsgBoxStyle.Information, "No Word to look up.")
                 Exit Sub
             End If
-            X = InStr(1, ClipText, " ")
-            If X > 0 Then
+            If InStr(1, ClipText, " ") > 0 Then
                 MsgBox("There can only be one word on the clipboard to look up at a time.", MsgBoxStyle.Information, "More then one word selected.")
             Else
                 Process.Start("http://en.wikipedia.org/wiki/" & ClipText)

@@ -82,15 +82,12 @@ Partial Public Class frmMain
         On Error Resume Next
         Dim iFile As Integer
         Dim path As String
-        Dim exist As Boolean
         Dim strFileout As String
         iFile = FreeFile()
         path = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Tech Speech\reminders.txt"
 
-        exist = My.Computer.FileSystem.FileExists(path)
-
         ' A missing file leaves the list as it was, without clearing it.
-        If exist = False Then Exit Sub
+        If My.Computer.FileSystem.FileExists(path) = False Then Exit Sub
 
         ' The list is rebuilt from the file each time, so earlier entries do not appear twice.
         listbSavedReminders.Items.Clear()
@@ -112,14 +109,11 @@ OkNext:
         On Error Resume Next
         Dim iFile As Integer
         Dim path As String
-        Dim exist As Boolean
         Dim strFileout As String
         iFile = FreeFile()
         path = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Tech Speech\short cuts.txt"
 
-        exist = My.Computer.FileSystem.FileExists(path)
-
-        If Not exist Then Exit Sub
+        If Not My.Computer.FileSystem.FileExists(path) Then Exit Sub
 
         lbShortCuts.Items.Clear()
         FileOpen(iFile, path, OpenMode.Input)
@@ -162,7 +156,6 @@ OkNext:
     End Sub
 
     Public Sub SaveToText()
-        Dim x As Object
         On Error GoTo errHandle
         ComDlgSave.Title = "Save to a Text File"
         ComDlgSave.Filter = "Text Files (*.txt)|*.txt"
@@ -185,7 +178,7 @@ errHandle:
         FileClose(iFile)
         If Err.Number <> 32755 Then SetSpeakingState(False, m_bPaused)
         If Err.Number <> 0 And Err.Number <> 32755 Then
-            x = MsgBox("File is in use. Please close the program currently using file.", MsgBoxStyle.Critical, "File in use.")
+            MsgBox("File is in use. Please close the program currently using file.", MsgBoxStyle.Critical, "File in use.")
         Else
             Exit Sub
         End If
@@ -200,12 +193,12 @@ errHandle:
 
         On Error Resume Next
         If txtWordtolistenfor.Text = "" Then
-            msg = MsgBox("Please Enter Spoke Word.", MsgBoxStyle.Information, "Tech Speech")
+            MsgBox("Please Enter Spoke Word.", MsgBoxStyle.Information, "Tech Speech")
             Exit Sub
         End If
 
         If txtPathtoProgram.Text = "" Then
-            msg = MsgBox("Please Enter File Path.", MsgBoxStyle.Information, "Tech Speech")
+            MsgBox("Please Enter File Path.", MsgBoxStyle.Information, "Tech Speech")
             Exit Sub
         End If
 
@@ -236,12 +229,11 @@ errHandle:
 
         On Error Resume Next
         Dim path As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Tech Speech\short cuts.txt"
-        Dim exist As Boolean = My.Computer.FileSystem.FileExists(path)
         Dim iFile As Integer
         Dim strFileOut As String
         Dim sCommand As String
         Dim pos As Integer
-        If exist Then
+        If My.Computer.FileSystem.FileExists(path) Then
             iFile = FreeFile()
             FileOpen(iFile, path, OpenMode.Input)
             Do While Not EOF(iFile)
@@ -259,10 +251,8 @@ OkNext:
             FileClose(iFile)
         End If
 
-        sCommand = "Note Pad"
-        Character.Commands.Add(sCommand, sCommand, sCommand)
-        sCommand = "Internet"
-        Character.Commands.Add(sCommand, sCommand, sCommand)
+        Character.Commands.Add("Note Pad", "Note Pad", "Note Pad")
+        Character.Commands.Add("Internet", "Internet", "Internet")
         Character.Commands.Add("Time", "Time", "Time")
         Character.Commands.Add("Date", "Date", "Date")
         Character.Commands.Add("Weather", "Weather", "Weather")

@@ -57,9 +57,9 @@ Partial Public Class frmMain
 
         ' The position has to be read here, before the character is unloaded further
         ' down.
-        SaveSetting(My.Application.Info.ProductName, "Character", "Top", CInt(Character.Top))
+        SaveSetting(My.Application.Info.ProductName, "Character", "Top", Character.Top)
 
-        SaveSetting(My.Application.Info.ProductName, "Character", "Left", CInt(Character.Left))
+        SaveSetting(My.Application.Info.ProductName, "Character", "Left", Character.Left)
 
 
         ' The use counter defaults to "1" when unset, so the first save stores 2. A stored 5
@@ -144,7 +144,6 @@ Partial Public Class frmMain
         Dim lobjShortcut As Object
         Dim sPath As String = ""
         Dim sLinkDir As String
-        Dim lbln As Boolean
 
         Dim objShell As Object = CreateObject("WScript.Shell")
         Select Case ShortCutType
@@ -162,8 +161,7 @@ Partial Public Class frmMain
         End Select
 
         ' An existing shortcut is never overwritten.
-        lbln = My.Computer.FileSystem.FileExists(sPath)
-        If lbln = True Then Exit Sub
+        If My.Computer.FileSystem.FileExists(sPath) Then Exit Sub
         lobjShortcut = objShell.CreateShortCut(sPath)
 
         If ShortCutType = 3 Then

@@ -165,7 +165,7 @@ Err_Handler:
         Voice = New SpVoice
 
         Dim CharacterName As String
-        Dim UseSAPISettings As Boolean, x As Object, x2 As Object, opt As SpeechLib.ISpeechObjectToken
+        Dim UseSAPISettings As Boolean, x As Object, opt As SpeechLib.ISpeechObjectToken
         Dim j
         Dim FileName As String
         ' Items are appended without clearing, so each call adds the voices again.
@@ -241,7 +241,7 @@ Err_Handler:
         x = Dir(FileName)
         If Len(x) > 0 Then
         Else
-            x2 = MsgBox(FileName & "Was not found you need this file to change Characters.", vbCritical, title:="File Not Found")
+            MsgBox(FileName & "Was not found you need this file to change Characters.", vbCritical, title:="File Not Found")
             Exit Sub
         End If
         FileOpen(1, FileName, OpenMode.Input)
@@ -267,7 +267,7 @@ Err_Handler:
         x = Dir(FileName)
         If Len(x) > 0 Then
         Else
-            x2 = MsgBox(FileName & "Was not found you need this file to change Characters.", vbCritical, title:="File Not Found")
+            MsgBox(FileName & "Was not found you need this file to change Characters.", vbCritical, title:="File Not Found")
             Exit Sub
         End If
         CharacterName = GetSetting(My.Application.Info.ProductName, "Character", "Name", My.Application.Info.DirectoryPath & "\Characters\Robby the Robot\Robby.acs")
@@ -301,7 +301,7 @@ Err_Handler:
 
     Private Sub AddFmts(ByRef name As String, ByVal fmt As SpeechLib.SpeechAudioFormatType)
         On Error Resume Next
-        Dim x As String
+        Dim x As Integer
         ' Count is the next free index, so the name is appended at the end and its format value is
         ' stored as item data at that same index. For example, with 3 items the name goes to index
         ' 3.
