@@ -1,14 +1,7 @@
 Imports SpeechLib
-Imports System.Runtime.InteropServices
-Imports Microsoft.Win32
-Imports System.Threading
 
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
-
-#Region "Speech Interface Code"
-
-#End Region
 
     Public Sub CheckReminders(ByVal Task As String)
         ' Errors are skipped, not raised. A line with no "]", or whose date is no date, is passed

@@ -1,5 +1,4 @@
 Imports SpeechLib
-Imports AgentObjects
 
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form

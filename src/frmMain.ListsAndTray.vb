@@ -1,20 +1,5 @@
-Imports AgentObjects
-Imports System.Threading
-Imports System.Threading.Thread
-Imports SpeechLib
-Imports Microsoft.VisualBasic.Compatibility
-
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
-
-#Region " Speech stuff. "
-
-    '   Speech synthesis variables
-
-    'Character count variable
-
-#End Region
-    'Declare global varables
 
     Private Sub listbSavedReminders_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles listbSavedReminders.Click
         'List box is used to select one of the saved reminders and then it is used to be able to delete it

@@ -1,5 +1,4 @@
 Imports SpeechLib
-Imports AgentObjects
 Imports System.Collections.ObjectModel
 
 Partial Public Class frmMain
@@ -205,6 +204,5 @@ Partial Public Class frmMain
         m_bSpeaking = bSpeaking
         m_bPaused = bPaused
     End Sub
-    ' Sapi Private Section Start
 
 End Class

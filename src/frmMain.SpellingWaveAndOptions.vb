@@ -2,7 +2,6 @@ Option Strict Off
 Option Explicit On
 
 Imports SpeechLib
-Imports Microsoft.VisualBasic
 Imports Microsoft.VisualBasic.Compatibility.VB6
 
 Partial Public Class frmMain
