@@ -4,48 +4,23 @@ Partial Public Class frmMain
 
     'Declarations
     Private Declare Function GetAsyncKeyState Lib "user32" (ByVal vKey As Integer) As Short
-    ''' <summary>
-    ''' Left at its default of zero, which is SVSFDefault in SAPI, so a Speak call passing this
-    ''' value blocks until speech ends unless SVSFlagsAsync is added.
-    ''' </summary>
     Private m_speakFlags As SpeechLib.SpeechVoiceSpeakFlags
-    ''' <summary>
-    ''' Matches the name of the SAPI 22 kHz 16-bit mono format type; that rate gives 22,050 samples
-    ''' × 2 bytes = 44,100 bytes per second of audio.
-    ''' </summary>
     Private Const DefaultFmt As String = "SAFT22kHz16BitMono"
     Private Const NoAudioOutput As String = "No audio ouput object available"
-    ''' <summary>
-    ''' Speaking and paused are kept as two separate flags, and both start False.
-    ''' </summary>
     Private m_bSpeaking As Boolean
     Private m_bPaused As Boolean
-    Private REadTxt As String
+    Private ReadTxt As String
     Public Character As AgentObjects.IAgentCtlCharacterEx
-    ''' <summary>
-    ''' Dim at class level declares a Private field.
-    ''' </summary>
     Dim mbMoving As Boolean
     Private Grammar As SpeechLib.ISpeechRecoGrammar
-    ''' <summary>
-    ''' A Short holds at most 32,767, so any count stored here must stay within that range.
-    ''' </summary>
     Private m_cChars As Short
     Private m_bRecoRunning As Boolean
     Public RegNumber As String
     Public msg As String
     Public FormLoading As Boolean
-    ''' <summary>
-    ''' The field initializer runs inside the constructor before InitializeComponent, so the value
-    ''' is 0 while the controls are being built.
-    ''' </summary>
     Public DisplayImage As Integer = 0
     Public NumberOfUse As Integer
 
-    ''' <summary>
-    ''' InitializeComponent must run before any control field is used; until then every WithEvents
-    ''' control field below is Nothing.
-    ''' </summary>
     Public Sub New()
         InitializeComponent()
     End Sub
@@ -53,10 +28,7 @@ Partial Public Class frmMain
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        ' Finally makes the base Dispose run even if disposing the component list throws.
         Try
-            ' When disposing is False the call comes from the finalizer, so the component list is
-            ' not touched.
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
             End If
@@ -73,10 +45,6 @@ Partial Public Class frmMain
     Friend WithEvents ToolStripButton8 As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripButton9 As System.Windows.Forms.ToolStripButton
-    ''' <summary>
-    ''' Windows Forms timers raise Tick on the UI thread, so a long Tick handler delays painting and
-    ''' input.
-    ''' </summary>
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents Timer2 As System.Windows.Forms.Timer
     Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
